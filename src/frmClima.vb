@@ -1,0 +1,3 @@
+Public Class frmClima
+
+End Class

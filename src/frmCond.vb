@@ -1,0 +1,3 @@
+Public Class frmCond
+
+End Class

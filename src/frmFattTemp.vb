@@ -1,0 +1,3 @@
+Public Class frmFattTemp
+
+End Class
