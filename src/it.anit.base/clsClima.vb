@@ -10,6 +10,8 @@ Namespace Global.it.anit.base
         Public zc As String = ""
         Public Ims As Double
         Public risc(12) As Integer
+        ''' <summary>Temperatura media esterna [°C] e pressione di vapore esterna [Pa] del mese (1 … 12).</summary>
+        Public Te(12), Pe(12) As Double
         Public tempOraEst(24) As Double
         Public irrOra(24, 8) As Double
 
