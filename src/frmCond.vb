@@ -1,3 +1,36 @@
+Imports it.anit.base
+
 Public Class frmCond
+
+    Public Sub New()
+        InitializeComponent()
+        Me.MdiParent = frmMainDalvovex
+        Me.Size = frmMainDalvovex.misuraInt
+        colForm(Me)
+        ' dodici righe, da ottobre a settembre, come le legge scriviCond
+        With Me.grdCond
+            .Rows.Add(12)
+            For j As Integer = 0 To 11
+                .Rows(j).Cells(0).Value = mese((j + 9) Mod 12 + 1)
+            Next
+        End With
+    End Sub
+
+    Private Sub frmCond_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        Dim VAP As New clsGlaser(parete)
+        VAP.calcCond()
+        scriviCond(Me.grdCond, VAP)
+        graficoCond(Me.picCond, VAP)
+        ' condensa non evaporata entro settembre: verifica non superata, come nella relazione
+        If parete.bCond Then
+            lblVerifica.Text = "Verifica non superata"
+            lblVerifica.BackColor = Color.Red
+            lblVerifica.ForeColor = Color.White
+        Else
+            lblVerifica.Text = "Verifica superata"
+            lblVerifica.BackColor = Color.LightGreen
+            lblVerifica.ForeColor = Color.Black
+        End If
+    End Sub
 
 End Class

@@ -223,7 +223,7 @@ Public Class frmPress
                 ' i is the calendar month, matching the checkbox Tag.
                 For i As Integer = 1 To 12
 
-                    Dim j As Integer = IIf(i > 9, i - 9, i + 2)
+                    Dim j As Integer = IIf(i > 9, i - 9, i + 3)
 
                     For Each It As clsInterfaccia In VAP.interfacce
                         If (It.Ma(j) > 0) Then

@@ -43,8 +43,8 @@ Sub scriviCond(ByRef grd As DataGridView, ByRef vap As clsGlaser)
             .Columns.RemoveAt(i - 1)
         Next
 
-        For i = 1 To parete.materiali.Count - 1
-            intf = vap.interfacce(i + 1)
+        For i = 1 To vap.interfacce.Count - 2
+            intf = vap.interfacce(i)
 
             If intf.bCond Then
                 .Columns.Add("Interfaccia" & i, "Interf." & i & vbCrLf & "Flusso Vap. [kg/m²s]")
