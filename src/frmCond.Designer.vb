@@ -37,7 +37,9 @@ Partial Class frmCond
         Me.grdCond.AllowUserToDeleteRows = False
         Me.grdCond.AllowUserToResizeRows = False
         Me.grdCond.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.grdCond.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.grdCond.ColumnHeadersDefaultCellStyle.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.grdCond.ColumnHeadersHeight = 48
+        Me.grdCond.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.grdCond.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colMese})
         Me.grdCond.Location = New System.Drawing.Point(12, 36)
         Me.grdCond.Name = "grdCond"

@@ -16,7 +16,9 @@ Public Class frmCond
         End With
     End Sub
 
-    Private Sub frmCond_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmCond_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        ' anche VisibleChanged: sotto Mono un figlio MDI rimostrato non sempre riceve Activated
+        If Not Me.Visible Then Return
         Dim VAP As New clsGlaser(parete)
         VAP.calcCond()
         scriviCond(Me.grdCond, VAP)

@@ -77,7 +77,9 @@ Partial Class frmFattTemp
         Me.grdMesi.AllowUserToDeleteRows = False
         Me.grdMesi.AllowUserToResizeRows = False
         Me.grdMesi.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.grdMesi.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.grdMesi.ColumnHeadersDefaultCellStyle.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.grdMesi.ColumnHeadersHeight = 48
+        Me.grdMesi.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.grdMesi.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colTsup100, Me.colFatt100, Me.colTsup80, Me.colFatt80})
         Me.grdMesi.Location = New System.Drawing.Point(22, 62)
         Me.grdMesi.Name = "grdMesi"
@@ -145,7 +147,7 @@ Partial Class frmFattTemp
         Me.grdRis.Name = "grdRis"
         Me.grdRis.ReadOnly = True
         Me.grdRis.RowHeadersWidth = 200
-        Me.grdRis.Size = New System.Drawing.Size(480, 120)
+        Me.grdRis.Size = New System.Drawing.Size(540, 120)
         Me.grdRis.TabIndex = 0
         '
         'colRis100
@@ -155,7 +157,7 @@ Partial Class frmFattTemp
         Me.colRis100.Name = "colRis100"
         Me.colRis100.ReadOnly = True
         Me.colRis100.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.colRis100.Width = 130
+        Me.colRis100.Width = 160
         '
         'colRis80
         '
@@ -164,14 +166,14 @@ Partial Class frmFattTemp
         Me.colRis80.Name = "colRis80"
         Me.colRis80.ReadOnly = True
         Me.colRis80.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.colRis80.Width = 130
+        Me.colRis80.Width = 160
         '
         'lblVerifica
         '
         Me.lblVerifica.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold)
         Me.lblVerifica.Location = New System.Drawing.Point(22, 157)
         Me.lblVerifica.Name = "lblVerifica"
-        Me.lblVerifica.Size = New System.Drawing.Size(480, 28)
+        Me.lblVerifica.Size = New System.Drawing.Size(540, 28)
         Me.lblVerifica.TabIndex = 1
         Me.lblVerifica.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '

@@ -20,7 +20,9 @@ Public Class frmFattTemp
     ''' Ricalcola la verifica a ogni attivazione: mesi di riscaldamento da ottobre, mese critico di
     ''' ciascun criterio in giallo; esito secondo il criterio della muffa.
     ''' </summary>
-    Private Sub frmFattTemp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmFattTemp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        ' anche VisibleChanged: sotto Mono un figlio MDI rimostrato non sempre riceve Activated
+        If Not Me.Visible Then Return
         Dim cs As clsCondSup = parete.condSup
         cs.calcola()
         Me.lblLoc.Text = clima.comune & " (" & clima.sigla & ")"

@@ -77,7 +77,7 @@ Public Class frmPress
         End With
     End Sub
 
-    Private Sub frmPress_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmPress_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
         ' calcola la condensa
         Dim grf As Graphics
         Dim i As Integer
