@@ -1,7 +1,7 @@
 Public Class frmApriPar
     Private IDpar As Integer
     ''' <summary>
-    ''' Runs each time the form gets focus, so the list is reloaded after every Hide and Show, and
+    ''' Runs each time the form gets focus, so the list is reloaded every time it is shown, and
     ''' the selection and layer grid are cleared.
     ''' </summary>
     Private Sub frmApriPar_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
@@ -79,7 +79,7 @@ Public Class frmApriPar
         btnElim.Enabled = True
     End Sub
     Private Sub btnAnnulla_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAnnulla.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btnElim_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnElim.Click
@@ -175,7 +175,7 @@ Public Class frmApriPar
         frmParete.Text = parete.descr
         ' The loaded build-up matches the stored one, so it starts unchanged.
         parete.bSalvato = True
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Public Sub New()

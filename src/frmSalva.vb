@@ -7,7 +7,7 @@ Public Class frmSalva
     Public bFin As Boolean
   
     ''' <summary>
-    ''' The form is hidden, never closed, so it reloads the text on every activation.
+    ''' A modal dialog is not disposed when closed, so it reloads the text on every activation.
     ''' </summary>
     Private Sub frmSalva_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         If bFin Then
@@ -23,12 +23,12 @@ Public Class frmSalva
         Else
             parete.descr = Trim(txtDescr.Text)
         End If
-        ' Annulla also hides, so it leaves the stored description unchanged.
-        Me.Hide()
+        ' Annulla also closes, so it leaves the stored description unchanged.
+        Me.Close()
     End Sub
 
     Private Sub btnAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnnulla.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub frmSalva_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

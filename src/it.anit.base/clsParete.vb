@@ -90,7 +90,7 @@ Namespace Global.it.anit.base
 
         ''' <summary>
         ''' Parametri periodici UNI EN ISO 13786 (periodo 24 h); in estate il flusso è discendente
-        ''' nelle coperture e ascendente nei pavimenti.
+        ''' nelle coperture e ascendente nei pavimenti, con le loro resistenze superficiali.
         ''' </summary>
         Public Sub calcF()
             Dim dirEst As Integer = mOrient
@@ -98,7 +98,11 @@ Namespace Global.it.anit.base
             If mOrient < 0 Then dirEst = 0
             Dim u1 As Double
             calcDin(Rsi, Rse, mOrient, u1, Yie, f, phi, chiInt, chiEst, Yii, Yee)
-            calcDin(RsiFlusso(dirEst), RseFlusso(dirEst), dirEst, Uest, YieEst, Fest, phiEst, chiIntEst, chiEstEst, YiiEst, YeeEst)
+            If dirEst = mOrient Then
+                calcDin(Rsi, Rse, dirEst, Uest, YieEst, Fest, phiEst, chiIntEst, chiEstEst, YiiEst, YeeEst)
+            Else
+                calcDin(RsiFlusso(dirEst), RseFlusso(dirEst), dirEst, Uest, YieEst, Fest, phiEst, chiIntEst, chiEstEst, YiiEst, YeeEst)
+            End If
         End Sub
 
         Private Sub calcDin(ByVal Ri As Double, ByVal Re As Double, ByVal dir As Integer, ByRef Ut As Double, ByRef Y As Double, ByRef fa As Double,
