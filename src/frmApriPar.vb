@@ -119,7 +119,7 @@ Public Class frmApriPar
             .descr = pare.Item("descr").ToString
             .orient = pare.Item("orient")
             .bSupE = pare.Item("SupEst")
-            ' A stored 0 is replaced by 4. Only 3 ticks chkInt.
+            ' A stored 0 is replaced by 4. Only 1 (internal surface) ticks chkInt.
             If .bSupE = 0 Then .bSupE = 4
             ' Val reads only '.' as the decimal separator, whatever the culture.
             .alpha = Val(VirgPunto(pare.Item("alpha").ToString))
@@ -131,7 +131,7 @@ Public Class frmApriPar
                 Case Else
                     frmParete.rbtOrPar.Checked = True
             End Select
-            If .bSupE = 3 Then
+            If .bSupE = 1 Then
                 frmParete.chkInt.Checked = True
             Else
                 frmParete.chkInt.Checked = False

@@ -497,7 +497,7 @@ Public Class frmParete
     Private Sub chkInt_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkInt.CheckedChanged
         If chkInt.Checked Then
             parete.bSupE = 1
-        Else
+        ElseIf parete.bSupE = 1 Then
             parete.bSupE = 4
         End If
         txtRsi.Text = parete.Rsi.ToString
