@@ -37,7 +37,7 @@ Public Class frmArch
         ' Entry 0 here is "Tutti i materiali utente", which has no category, so the index passed
         ' on is one lower. Choosing it passes -1.
         frmParete.cboCat.SelectedIndex = cboCat.SelectedIndex - 1
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub grdMat_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdMat.CellClick

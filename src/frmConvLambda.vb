@@ -23,7 +23,7 @@ Public Class frmConvLambda
         ' values as entered.
         Me.convLambda.lambdaD = 0
 
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub txt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtT.KeyPress, txtLambdaD.KeyPress, txtFt.KeyPress
@@ -67,7 +67,7 @@ Public Class frmConvLambda
 
     Private Sub btnIns_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIns.Click
 
-        Me.Hide()
+        Me.Close()
 
     End Sub
 
