@@ -87,7 +87,7 @@ Namespace Global.System.Data.OleDb
         ''' <summary>The SQLite command, the parameters bound by position ("?" marks).</summary>
         Private Function comando() As SQLiteCommand
             If Connection Is Nothing OrElse Connection.State <> ConnectionState.Open Then
-                Throw New InvalidOperationException("ExecuteReader: Connection property has not been initialized or is not open.")
+                Throw New InvalidOperationException("The connection has not been set or is not open.")
             End If
             Dim cmd As New SQLiteCommand(CommandText, Connection.cnn)
             For Each p As OleDbParameter In Parameters.Lista
