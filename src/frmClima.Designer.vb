@@ -192,24 +192,24 @@ Partial Class frmClima
         Me.grdMesi.Name = "grdMesi"
         Me.grdMesi.ReadOnly = True
         Me.grdMesi.RowHeadersWidth = 110
-        Me.grdMesi.Size = New System.Drawing.Size(490, 350)
+        Me.grdMesi.Size = New System.Drawing.Size(565, 350)
         Me.grdMesi.TabIndex = 4
         '
         'clnTe
         '
-        Me.clnTe.HeaderText = "Temperatura media esterna [°C]"
+        Me.clnTe.HeaderText = "Temperatura media [°C]"
         Me.clnTe.Name = "clnTe"
         Me.clnTe.ReadOnly = True
         Me.clnTe.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.clnTe.Width = 120
+        Me.clnTe.Width = 150
         '
         'clnPe
         '
-        Me.clnPe.HeaderText = "Pressione di vapore esterna [Pa]"
+        Me.clnPe.HeaderText = "Pressione di vapore [Pa]"
         Me.clnPe.Name = "clnPe"
         Me.clnPe.ReadOnly = True
         Me.clnPe.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.clnPe.Width = 120
+        Me.clnPe.Width = 150
         '
         'clnRisc
         '
@@ -217,7 +217,7 @@ Partial Class frmClima
         Me.clnRisc.Name = "clnRisc"
         Me.clnRisc.ReadOnly = True
         Me.clnRisc.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.clnRisc.Width = 120
+        Me.clnRisc.Width = 150
         '
         'frmClima
         '

@@ -36,7 +36,7 @@ Public Class ClimaTests
         evento(f, "frmUlim_Activated")
         ' Zone D walls: 0.34 / 0.36; Ims 305 ≥ 290, light wall checked on Yie < 0.10.
         Assert.Equal({0.34, 0.36}, {f.grdUlim.Rows(0).Cells(0).Value, f.grdUlim.Rows(0).Cells(1).Value})
-        Assert.Same(f.grdYie.Rows(2).Cells(0).Style.BackColor, Drawing.Color.Green)
+        Assert.Equal(Drawing.Color.Green, f.grdYie.Rows(2).Cells(0).Style.BackColor)
         Assert.Equal(Drawing.Color.Red, f.grdYie.Rows(1).Cells(0).Style.BackColor)
         scegli("Milano", "Milano")
         evento(f, "frmUlim_Activated")
