@@ -137,6 +137,7 @@ Public Class frmApriFin
                 .Afdi = Val(VirgPunto(pagineMat("AsvI").ToString))
                 .U = Val(VirgPunto(pagineMat("Uf").ToString))
             End With
+            finestra.pann.area(0) = finestra.area - Val(VirgPunto(pagineMat("Af").ToString))
         End If
         pagineMat.Close()
 
@@ -175,6 +176,9 @@ Public Class frmApriFin
                 .nrVetri = pagineMat("nrVetri")
                 .incl = Val(VirgPunto(pagineMat("incl").ToString))
                 .U = Val(VirgPunto(pagineMat("Ug").ToString))
+                .area = Val(VirgPunto(pagineMat("Ag").ToString))
+                finestra.pann.area(0) -= .area
+                finestra.calcArea()
             End With
         End If
         pagineMat.Close()
@@ -192,6 +196,7 @@ Public Class frmApriFin
             With giunto
                 If pagineMat("tipo") = 1 Then .bMiglio = pagineMat("bMiglio")
                 .psi = Val(VirgPunto(pagineMat("psi").ToString))
+                .lungh = Val(VirgPunto(pagineMat("lungh").ToString))
             End With
         End While
         pagineMat.Close()

@@ -93,7 +93,7 @@ Public Class frmGeom
         If finestra.tipo < 9 Then
             ' This reads the red set by controllo, so controllo must run before abilita in every
             ' handler.
-            If Val(VirgPunto(Me.txtLunghG.Text)) = 0 Or Me.txtLunghG.BackColor = Color.Red Then
+            If Val(VirgPunto(Me.txtLg.Text)) = 0 Or Me.txtLg.BackColor = Color.Red Then
                 b = False
             End If
             If Val(VirgPunto(Me.txtHg1.Text)) = 0 Or Me.txtHg1.BackColor = Color.Red Then
@@ -306,11 +306,11 @@ Public Class frmGeom
     End Sub
 
     Private Sub txtLunghG_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLunghG.KeyUp
-        finestra.Lg = Val(VirgPunto(Me.txtLg.Text))
+        finestra.giuntoTrasp.lungh = Val(VirgPunto(Me.txtLunghG.Text))
         abilita()
     End Sub
     Private Sub txtLunghP_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtLunghP.KeyUp
-        finestra.Lg = Val(VirgPunto(Me.txtLg.Text))
+        finestra.giuntoPann.lungh = Val(VirgPunto(Me.txtLunghP.Text))
         abilita()
     End Sub
 

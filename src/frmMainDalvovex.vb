@@ -520,7 +520,7 @@ Public Class frmMainDalvovex
             Dim m As clsMateriale
             ' Materials are read by position 1 to Count, and the position is stored as nr.
             For n As Integer = 1 To finestra.pann.materiali.Count
-                m = finestra.pann.materiali.Item(n)
+                m = finestra.pann.materiali.Item(n - 1)
                 cmd.CommandText = "INSERT INTO pannMat (ID,nr,cat,nome,spess,massaSup,res,vent,epsInt,epsEst,bUte) VALUES (" & nID & "," & n & ",?,?," &
                     VirgPunto(m.spess.ToString) & "," & VirgPunto(m.massaSup.ToString) & "," & VirgPunto(m.Res.ToString) & "," & m.vent & "," & VirgPunto(m.epsInt.ToString) & "," &
                     VirgPunto(m.epsEst.ToString) & "," & m.bUte & ")"

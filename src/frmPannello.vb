@@ -156,7 +156,7 @@ Public Class frmPannello
             mat = New it.anit.base.clsMateriale
         Else
             If pos <= pann.materiali.Count Then
-                mat = pann.materiali.Item(pos)
+                mat = pann.materiali.Item(pos - 1)
             Else
                 mat = New it.anit.base.clsMateriale
             End If
@@ -204,7 +204,7 @@ Public Class frmPannello
             Else
                 ' Inserting at pos puts the new layer before the one now at pos. A pos past the
                 ' end appends.
-                pann.materiali.Insert(pos, mat)
+                pann.materiali.Insert(pos - 1, mat)
             End If
         End If
         aggiornaDati()
@@ -293,7 +293,7 @@ Public Class frmPannello
             Y = 10
             L = 170
             For i = 1 To .Count
-                mat = .Item(i)
+                mat = .Item(i - 1)
                 col = colore(mat.cat)
                 br1 = New SolidBrush(col)
                 br2 = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.BackwardDiagonal, Color.Black, col)
@@ -378,11 +378,11 @@ Public Class frmPannello
             MsgBox("Selezionare lo strato da eliminare")
             Exit Sub
         End If
-        ris = MsgBox("Eliminare " & pann.materiali.Item(num).descr & "?", MsgBoxStyle.YesNo)
+        ris = MsgBox("Eliminare " & pann.materiali.Item(num - 1).descr & "?", MsgBoxStyle.YesNo)
         If ris = MsgBoxResult.No Then
             Exit Sub
         End If
-        pann.materiali.RemoveAt(num)
+        pann.materiali.RemoveAt(num - 1)
         aggiornaDati()
     End Sub
 
