@@ -190,7 +190,7 @@ Namespace Global.it.anit.base
     Public Class clsVetro
         Public descr As String = ""
         Public spess As Double
-        Public lambda As Double
+        Public lambda As Double = 1
         Public epsEst As Double
         Public tau As Double
         Public rho As Double
