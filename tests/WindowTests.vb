@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.IO
 Imports System.Reflection
 Imports System.Threading
@@ -6,6 +7,90 @@ Imports EvsaLin
 
 ''' <summary>Serramenti: clsFinestra (UNI EN ISO 10077-1, UNI EN 673, UNI EN 410) e i form che la usano.</summary>
 Public Class WindowTests
+
+    ' Il programma come lo lascia frmSplash: file accanto al programma, archivio utente (copia del
+    ' modello in una cartella temporanea) aperto, finestra principale visibile. I form vivono tutti su
+    ' un solo thread.
+    Private Shared ui As Thread, coda As New Concurrent.BlockingCollection(Of Action)
+
+    Private Shared Sub suUI(a As Action)
+        If ui Is Nothing Then
+            ui = New Thread(Sub()
+                                For Each x In coda.GetConsumingEnumerable() : x() : Next
+                            End Sub) With {.IsBackground = True}
+            ui.SetApartmentState(ApartmentState.STA) : ui.Start()
+        End If
+        Dim err As Exception = Nothing, fatto As New ManualResetEventSlim
+        coda.Add(Sub()
+                     Try
+                         If Not pronto Then avvia()
+                         a() : Application.DoEvents()
+                     Catch ex As Exception
+                         err = ex
+                     End Try
+                     fatto.Set()
+                 End Sub)
+        fatto.Wait()
+        If err IsNot Nothing Then Throw New Exception(err.ToString)
+    End Sub
+
+    Private Shared ReadOnly prog As Assembly = GetType(frmGeom).Assembly
+    Private Shared pronto As Boolean
+
+    ' i form predefiniti del thread dei form
+    Private Shared ReadOnly Property F As EvsaLin.My.MyProject.MyForms
+        Get
+            Return EvsaLin.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Shared Sub avvia()
+        Dim app = EvsaLin.My.MyProject.Application
+        GetType(ApplicationServices.ApplicationBase).GetField("m_AssemblyInfo", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(app, New ApplicationServices.AssemblyInfo(prog))
+        dirAppl = app.Info.DirectoryPath : pronto = True
+        F.frmMainDalvovex.Show()
+        If connUte IsNot Nothing Then Exit Sub
+        dirUte = Path.Combine(Path.GetTempPath(), "i8" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(dirUte)
+        File.Copy(Path.Combine(dirAppl, "DATI", "modUte.mdb"), Path.Combine(dirUte, "RHTu.mdb"))
+        connUte = Activator.CreateInstance(prog.GetType("System.Data.OleDb.OleDbConnection"))
+        connUte.ConnectionString = ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Path.Combine(dirUte, "RHTu.mdb") & "; Jet OLEDB:Database Password=" & psswd)
+        connUte.Open()
+    End Sub
+
+    ' Risponde alle finestre di messaggio come l'utente, col risultato dato.
+    Private Shared Function rispondi(r As DialogResult) As Windows.Forms.Timer
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                   d.DialogResult = r
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Sub evento(o As Object, nome As String, Optional riga As Integer = -1)
+        Dim m = o.GetType().GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance)
+        m.Invoke(o, If(m.GetParameters().Length = 0, {}, {o, If(riga < 0, EventArgs.Empty, New DataGridViewCellEventArgs(0, riga))}))
+    End Sub
+
+    ' Una finestra a due ante, vetro sopra e pannello sotto, con telaio, vetro, giunti e pannello.
+    Private Shared Function mista() As clsFinestra
+        Dim f = finestra(6, 1, 1.2, 2.2, 0.45, 1.2, 0.6)
+        f.trasp = doppioArgon(0.05) : f.calcArea()
+        f.telaio.indMat = 3
+        f.calcPsi(0) : f.giuntoPann.psi = 0.1
+        f.pann.materiali.Add(New clsMateriale With {.cat = "ISO", .descr = "Isolante", .spess = 0.03, .lambda = 0.035, .rho = 30})
+        f.pann.U = 0.9 : f.descr = "Prova i8"
+        modFin.finestra = f
+        Return f
+    End Function
+
+    Private Shared Sub scrivi(t As TextBox, v As String)
+        t.Text = v
+        t.GetType().GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New KeyEventArgs(Keys.Enter)})
+    End Sub
 
     Private Shared Function doppioArgon(eps2 As Double) As clsTrasp
         Dim t As New clsTrasp
@@ -69,6 +154,129 @@ Public Class WindowTests
         Assert.Equal(0.06, f.giuntoTrasp.psi)     ' distanziatori migliorati (prospetto E.2)
         f.calcU()
         Assert.Equal((1.035 * f.trasp.U + 0.645 * 1.3 + 6.4 * 0.06) / 1.68, f.U, 6)
+    End Sub
+
+
+    <Fact>
+    Public Sub Lavoro1_NuovaFinestra()
+        suUI(Sub()
+                 modFin.finestra = New clsFinestra(clima)
+                 Dim t As New frmTipoSerr
+                 t.Show() : evento(t, "frmTipoSerr_Activated")
+                 t.rbtFin2.Checked = True : t.cboMat.SelectedIndex = 0
+                 Assert.True(t.btnAvanti.Enabled)
+                 t.btnAvanti.PerformClick()
+                 With F.frmGeom
+                     .txtLw.Text = "1,2" : .txtHw.Text = "1.4" : .txtLg.Text = "0.45" : .txtHg1.Text = "1.15"
+                     Assert.Equal({"1.68", "1.04", "0.65", "6.40"}, {.txtAw.Text, .txtAg.Text, .lblAf.Text, .txtLunghG.Text})
+                     Assert.True(F.frmMainDalvovex.btnTelaio.Enabled)
+                     .txtLg.Text = "0.7"
+                     Assert.Equal(Color.Red, .txtLg.BackColor)
+                     Assert.False(F.frmMainDalvovex.btnTelaio.Enabled)
+                     .txtLg.Text = "0.45"
+                 End With
+             End Sub)
+    End Sub
+
+
+    <Fact>
+    Public Sub Lavoro2_Telaio()
+        suUI(Sub()
+                 mista()
+                 With F.frmTelai
+                     .Show() : evento(F.frmTelai, "frmTelai_Activated")
+                     .rbtMatPla.Checked = True : .rbtPla2.Checked = True
+                     Assert.Equal("2.2", .txtUf.Text)
+                     .rbtMatMet.Checked = True : .rbtMetSenza.Checked = True
+                     scrivi(.txtAfe, "0.9") : scrivi(.txtAfde, "0.8")
+                     Assert.NotEqual("", .errArea.GetError(.txtAfe)) : Assert.Equal("", .txtUf.Text)
+                     scrivi(.txtAfe, "0.5") : Assert.NotEqual("", .txtUf.Text)
+                     scrivi(.txtAfdi, "0") : Assert.Equal("", .txtUf.Text)
+                     scrivi(.txtAfde, "1.8") : scrivi(.txtAfi, "0.9") : scrivi(.txtAfdi, "0.9")
+                     Assert.Equal(Format(1 / (0.13 + 1 / 5.9 - 0.17 + 0.04 * 0.5 / 1.8), "0.00"), .txtUf.Text)
+                 End With
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Lavoro3_SuperficieVetrata()
+        suUI(Sub()
+                 modFin.finestra = finestra(2, 0, 1.2, 1.4, 0.45, 1.15)
+                 Dim v = F.frmVetri
+                 v.Show() : evento(v, "frmVetri_Activated")
+                 evento(v, "grdSerr_CellClick", 3)
+                 v.txtDescrVetro.Text = "Basso emissivo i8" : v.txtSpessVetro.Text = "4" : v.txtLambda.Text = "1"
+                 v.txtEps.Text = "0.05" : v.txtTau.Text = "0.83" : v.txtRho.Text = "0.075"
+                 v.cmdSalvaVetro.PerformClick() : v.cmdAggiungi.PerformClick()
+                 Dim r = v.grdVetri.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Basso emissivo i8").Index
+                 evento(v, "grdSerr_CellClick", 1) : v.txtEps.Text = "0.837" : v.cmdAggiungi.PerformClick()
+                 evento(v, "grdSerr_CellClick", 2) : v.txtSpessInterc.Text = "16"
+                 v.rbtCalcRes.Checked = True : v.rbtGasArgon.Checked = True : v.btnAggInterc.PerformClick()
+                 Assert.Equal(Format(doppioArgon(0.05).U, "0.000"), v.txtUw.Text)
+                 Assert.Equal("Argon", v.grdSerr.Rows(2).HeaderCell.Value)
+                 v.txtIncl.Text = "120" : Assert.NotEqual("", v.errVetri.GetError(v.txtIncl))
+                 v.txtIncl.Text = "90"
+                 evento(v, "grdSerr_CellClick", 1) : evento(v, "grdVetri_CellClick", r)
+                 Using rispondi(DialogResult.Yes) : v.btnElimVetro.PerformClick() : End Using
+                 Assert.DoesNotContain(v.grdVetri.Rows.Cast(Of DataGridViewRow), Function(x) CStr(x.Cells(0).Value) = "Basso emissivo i8")
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Lavoro4_Giunzioni()
+        suUI(Sub()
+                 Dim fin = mista()
+                 fin.telaio.indMat = 7 : fin.giuntoTrasp.psi = 0
+                 With F.frmGiunti
+                     .Show() : evento(F.frmGiunti, "frmGiunti_Activated")
+                     .btnCalcPsi.PerformClick() : Assert.Equal("0.11", .txtPsiG.Text)
+                     .chkMiglio.Checked = True : Assert.Equal("0.08", .txtPsiG.Text)
+                     .txtPsiP.Text = "0.15" : Assert.Equal(0.15, fin.giuntoPann.psi)
+                 End With
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Lavoro6_RisultatiEVerifiche()
+        suUI(Sub()
+                 Dim fin = mista()
+                 clima.sigla = ""
+                 Using rispondi(DialogResult.No)
+                     F.frmRisFin.Show() : evento(F.frmRisFin, "frmRisFin_Activated")
+                 End Using
+                 Dim g = F.frmRisFin.grdRis
+                 Assert.Equal({"Telaio", "Superficie vetrata", "Giunto vetro/telaio", "Pannello opaco", "Giunto pannello/telaio", "TOTALE"},
+                              g.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.HeaderCell.Value)))
+                 Assert.Equal((1.08 * fin.trasp.U + 1.02 * fin.telaio.U + 0.54 * 0.9 + 6.6 * fin.giuntoTrasp.psi + 4.2 * 0.1) / 2.64, fin.U, 6)
+                 Assert.Equal(fin.U.ToString("0.00"), g.Rows(5).Cells(2).Value)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Lavoro7_SalvaRiapriElimina()
+        suUI(Sub()
+                 Dim fin = mista()
+                 fin.calcU()
+                 Dim Uw = fin.U
+                 Using rispondi(DialogResult.OK) : evento(F.frmMainDalvovex, "salvaFin") : End Using
+                 Using rispondi(DialogResult.Yes) : evento(F.frmMainDalvovex, "salvaFin") : End Using
+                 Dim a = F.frmApriFin
+                 a.Show() : evento(a, "frmApriFin_Activated")
+                 Dim r = a.grdFin.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Prova i8").Index
+                 evento(a, "grdPar_CellClick", r) : a.btnApri.PerformClick()
+                 Dim g = modFin.finestra
+                 Assert.NotSame(fin, g)
+                 g.calcU()
+                 Assert.Equal(Uw, g.U, 9)
+                 Assert.Equal({6, 1, 3}, {g.tipo, g.bOpa, g.telaio.indMat})
+                 Assert.Equal({fin.trasp.area, fin.pann.area(0), fin.giuntoPann.lungh, fin.trasp.U, fin.telaio.U}.Select(Function(x) Math.Round(x, 9)),
+                              {g.trasp.area, g.pann.area(0), g.giuntoPann.lungh, g.trasp.U, g.telaio.U}.Select(Function(x) Math.Round(x, 9)))
+                 Assert.Equal({"Argon", "Isolante"}, {g.trasp.intGas(1).descr, g.pann.materiali(0).descr})
+                 a.Show() : evento(a, "frmApriFin_Activated")
+                 evento(a, "grdPar_CellClick", r)
+                 Using rispondi(DialogResult.Yes) : a.btnElim.PerformClick() : End Using
+                 Assert.Equal(0, a.grdFin.Rows.Cast(Of DataGridViewRow).Count(Function(x) CStr(x.Cells(0).Value) = "Prova i8"))
+             End Sub)
     End Sub
 
 End Class
