@@ -12,6 +12,7 @@ Imports MigraDoc.Rendering
 Imports System.Data.OleDb
 Imports MigraDoc.DocumentObjectModel.Shapes
 Imports System.Security.Cryptography
+Imports Color = System.Drawing.Color
 
 Module modPan
     Public sDoc As String
