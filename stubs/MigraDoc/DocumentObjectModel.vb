@@ -14,13 +14,19 @@ Namespace Global.MigraDoc.DocumentObjectModel
         Friend Function G(Of T)(k As String, Optional d As T = Nothing) As T
             Dim v As Object = Nothing
             If Not Valori.TryGetValue(k, v) Then Return d
-            If TypeOf v Is String AndAlso GetType(T).IsEnum Then v = [Enum].Parse(GetType(T), CStr(v))
+            If Not TypeOf v Is T AndAlso GetType(T).IsEnum Then v = [Enum].Parse(GetType(T), v.ToString)
             Return DirectCast(v, T)
         End Function
 
         Friend Function C(Of T As {DocumentObject, New})(k As String) As T
             If Not Valori.ContainsKey(k) Then Valori(k) = New T
             Return DirectCast(Valori(k), T)
+        End Function
+
+        Friend Function F(k As String) As DocumentObject
+            Dim v As Object = Nothing
+            Valori.TryGetValue(k, v)
+            Return TryCast(v, DocumentObject)
         End Function
 
         Friend Function Aggiungi(Of T)(o As T) As T
@@ -827,7 +833,15 @@ Namespace Global.MigraDoc.DocumentObjectModel.IO
             If v.EndsWith("pt") Then Return Unit.FromPoint(Double.Parse(v.Substring(0, v.Length - 2), CultureInfo.InvariantCulture))
             Dim n As Integer
             If Integer.TryParse(v, n) Then Return n
-            Return v
+            Return New Parola With {.N = v}
         End Function
+
+        ' An enumeration value read back by name.
+        Private Class Parola
+            Friend N As String
+            Public Overrides Function ToString() As String
+                Return N
+            End Function
+        End Class
     End Class
 End Namespace
