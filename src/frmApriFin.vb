@@ -54,9 +54,9 @@ Public Class frmApriFin
     End Sub
 
     Private Sub btnAnnulla_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAnnulla.Click
-        ' The form is hidden, not closed, so the same instance is reused and reloads on its next
-        ' activation.
-        Me.Hide()
+        ' A modal dialog is not disposed when closed, so the same instance is reused and reloads on
+        ' its next activation.
+        Me.Close()
     End Sub
 
     Private Sub btnElim_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnElim.Click
@@ -239,7 +239,7 @@ Public Class frmApriFin
         pagineMat.Close()
 
         ' frmGeom is shown before aggiorna so it redraws with the loaded window.
-        Me.Hide()
+        Me.Close()
         frmMainDalvovex.btnGeom.BackColor = colGiallo
         frmGeom.Show()
         frmGeom.aggiorna()

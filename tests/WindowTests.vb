@@ -272,7 +272,7 @@ Public Class WindowTests
                  Assert.Equal({fin.trasp.area, fin.pann.area(0), fin.giuntoPann.lungh, fin.trasp.U, fin.telaio.U}.Select(Function(x) Math.Round(x, 9)),
                               {g.trasp.area, g.pann.area(0), g.giuntoPann.lungh, g.trasp.U, g.telaio.U}.Select(Function(x) Math.Round(x, 9)))
                  Assert.Equal({"Argon", "Isolante"}, {g.trasp.intGas(1).descr, g.pann.materiali(0).descr})
-                 a.Show() : evento(a, "frmApriFin_Activated")
+                 a = F.frmApriFin : a.Show() : evento(a, "frmApriFin_Activated")
                  evento(a, "grdPar_CellClick", r)
                  Using rispondi(DialogResult.Yes) : a.btnElim.PerformClick() : End Using
                  Assert.Equal(0, a.grdFin.Rows.Cast(Of DataGridViewRow).Count(Function(x) CStr(x.Cells(0).Value) = "Prova i8"))

@@ -18,7 +18,7 @@ Namespace Global.it.anit.base
 
         Public Sub New(ByVal clima As clsClima)
             mClima = clima
-            pann = New clsParete(clima)
+            pann = New clsParete(clima) With {.bSupE = 0}
         End Sub
 
         Public ReadOnly Property nrAnte As Integer
