@@ -407,6 +407,7 @@ Public Class frmPannello
 
     Private Sub frmParete_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' The form refreshes on every activation, so changes made to pann elsewhere are shown.
+        pann = finestra.pann
         aggiornaDati()
     End Sub
 

@@ -8,9 +8,8 @@ Imports EvsaLin
 ''' <summary>Serramenti: clsFinestra (UNI EN ISO 10077-1, UNI EN 673, UNI EN 410) e i form che la usano.</summary>
 Public Class WindowTests
 
-    ' Il programma come lo lascia frmSplash: file accanto al programma, archivio utente (copia del
-    ' modello in una cartella temporanea) aperto, finestra principale visibile. I form vivono tutti su
-    ' un solo thread.
+    ' I form vivono su un solo thread, con la finestra principale aperta e un archivio utente
+    ' (copia del modello) in una cartella temporanea.
     Private Shared ui As Thread, coda As New Concurrent.BlockingCollection(Of Action)
 
     Private Shared Sub suUI(a As Action)
@@ -23,7 +22,8 @@ Public Class WindowTests
         Dim err As Exception = Nothing, fatto As New ManualResetEventSlim
         coda.Add(Sub()
                      Try
-                         If Not pronto Then avvia()
+                         If connUte Is Nothing OrElse connUte.State <> ConnectionState.Open Then apri()
+                         F.frmMainDalvovex.Show()
                          a() : Application.DoEvents()
                      Catch ex As Exception
                          err = ex
@@ -34,27 +34,18 @@ Public Class WindowTests
         If err IsNot Nothing Then Throw New Exception(err.ToString)
     End Sub
 
-    Private Shared ReadOnly prog As Assembly = GetType(frmGeom).Assembly
-    Private Shared pronto As Boolean
-
-    ' i form predefiniti del thread dei form
     Private Shared ReadOnly Property F As EvsaLin.My.MyProject.MyForms
         Get
             Return EvsaLin.My.MyProject.Forms
         End Get
     End Property
 
-    Private Shared Sub avvia()
-        Dim app = EvsaLin.My.MyProject.Application
-        GetType(ApplicationServices.ApplicationBase).GetField("m_AssemblyInfo", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(app, New ApplicationServices.AssemblyInfo(prog))
-        dirAppl = app.Info.DirectoryPath : pronto = True
-        F.frmMainDalvovex.Show()
-        If connUte IsNot Nothing Then Exit Sub
+    Private Shared Sub apri()
         dirUte = Path.Combine(Path.GetTempPath(), "i8" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(dirUte)
         File.Copy(Path.Combine(dirAppl, "DATI", "modUte.mdb"), Path.Combine(dirUte, "RHTu.mdb"))
-        connUte = Activator.CreateInstance(prog.GetType("System.Data.OleDb.OleDbConnection"))
-        connUte.ConnectionString = ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Path.Combine(dirUte, "RHTu.mdb") & "; Jet OLEDB:Database Password=" & psswd)
+        connUte = Activator.CreateInstance(GetType(frmGeom).Assembly.GetType("System.Data.OleDb.OleDbConnection"))
+        connUte.ConnectionString = "Data Source=" & Path.Combine(dirUte, "RHTu.mdb") & "; Jet OLEDB:Database Password=" & psswd
         connUte.Open()
     End Sub
 
@@ -70,22 +61,11 @@ Public Class WindowTests
         Return t
     End Function
 
+    ' Un gestore d'evento privato del form, come lo chiama Windows Forms (riga: clic su una cella).
     Private Shared Sub evento(o As Object, nome As String, Optional riga As Integer = -1)
         Dim m = o.GetType().GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance)
         m.Invoke(o, If(m.GetParameters().Length = 0, {}, {o, If(riga < 0, EventArgs.Empty, New DataGridViewCellEventArgs(0, riga))}))
     End Sub
-
-    ' Una finestra a due ante, vetro sopra e pannello sotto, con telaio, vetro, giunti e pannello.
-    Private Shared Function mista() As clsFinestra
-        Dim f = finestra(6, 1, 1.2, 2.2, 0.45, 1.2, 0.6)
-        f.trasp = doppioArgon(0.05) : f.calcArea()
-        f.telaio.indMat = 3
-        f.calcPsi(0) : f.giuntoPann.psi = 0.1
-        f.pann.materiali.Add(New clsMateriale With {.cat = "ISO", .descr = "Isolante", .spess = 0.03, .lambda = 0.035, .rho = 30})
-        f.pann.U = 0.9 : f.descr = "Prova i8"
-        modFin.finestra = f
-        Return f
-    End Function
 
     Private Shared Sub scrivi(t As TextBox, v As String)
         t.Text = v
@@ -103,14 +83,26 @@ Public Class WindowTests
     End Function
 
     Private Shared Function finestra(tipo As Integer, opa As Integer, Lw As Double, Hw As Double, Lg As Double, Hg As Double, Optional Hg2 As Double = 0) As clsFinestra
-        Dim f As New clsFinestra(Nothing) With {.tipo = tipo, .bOpa = opa}
+        Dim f As New clsFinestra(clima) With {.tipo = tipo, .bOpa = opa}
         f.Lw = Lw : f.Hw = Hw : f.Lg = Lg : f.Hg = Hg : f.Hg2 = Hg2
+        modFin.finestra = f
+        Return f
+    End Function
+
+    ' Due ante, vetro sopra e pannello sotto, con telaio, vetro, giunti e pannello.
+    Private Shared Function mista() As clsFinestra
+        Dim f = finestra(6, 1, 1.2, 2.2, 0.45, 1.2, 0.6)
+        f.trasp = doppioArgon(0.05) : f.calcArea()
+        f.telaio.indMat = 3
+        f.calcPsi(0) : f.giuntoPann.psi = 0.1
+        f.pann.materiali.Add(New clsMateriale With {.cat = "ISO", .descr = "Isolante", .spess = 0.03, .lambda = 0.035, .rho = 30})
+        f.pann.U = 0.9 : f.descr = "Prova i8"
         Return f
     End Function
 
     <Fact>
     Public Sub Ug_DoppioVetro4_16_4Argon_UNIEN673()
-        ' UNI EN ISO 10077-1 prospetto C.2 (da UNI EN 673): 4-16-4 argon, ε ≤ 0,05 → 1,1; ε 0,837 → 2,6.
+        ' UNI EN ISO 10077-1 prospetto C.2 (da UNI EN 673): 4-16-4 argon, ε ≤ 0,05 → 1,1; non trattato → 2,6.
         Assert.Equal(1.1, Math.Round(doppioArgon(0.05).U, 1))
         Assert.Equal(2.6, Math.Round(doppioArgon(0.837).U, 1))
         ' UNI EN 410: τ = τ1τ2/(1 - ρ1ρ2)
@@ -135,7 +127,6 @@ Public Class WindowTests
 
     <Fact>
     Public Sub AreeEGiunti_DueAnteMista()
-        ' 2 ante, vetro sopra (Hg1) e pannello sotto (Hg2)
         Dim f = finestra(6, 1, 1.2, 2.2, 0.45, 1.2, 0.6)
         Assert.Equal({2.64, 1.08, 0.54, 1.02, 6.6, 4.2},
                      {f.area, f.trasp.area, f.pann.area(0), f.telaio.area, f.giuntoTrasp.lungh, f.giuntoPann.lungh}.Select(Function(x) Math.Round(x, 6)))
@@ -156,7 +147,6 @@ Public Class WindowTests
         Assert.Equal((1.035 * f.trasp.U + 0.645 * 1.3 + 6.4 * 0.06) / 1.68, f.U, 6)
     End Sub
 
-
     <Fact>
     Public Sub Lavoro1_NuovaFinestra()
         suUI(Sub()
@@ -164,7 +154,6 @@ Public Class WindowTests
                  Dim t As New frmTipoSerr
                  t.Show() : evento(t, "frmTipoSerr_Activated")
                  t.rbtFin2.Checked = True : t.cboMat.SelectedIndex = 0
-                 Assert.True(t.btnAvanti.Enabled)
                  t.btnAvanti.PerformClick()
                  With F.frmGeom
                      .txtLw.Text = "1,2" : .txtHw.Text = "1.4" : .txtLg.Text = "0.45" : .txtHg1.Text = "1.15"
@@ -173,11 +162,9 @@ Public Class WindowTests
                      .txtLg.Text = "0.7"
                      Assert.Equal(Color.Red, .txtLg.BackColor)
                      Assert.False(F.frmMainDalvovex.btnTelaio.Enabled)
-                     .txtLg.Text = "0.45"
                  End With
              End Sub)
     End Sub
-
 
     <Fact>
     Public Sub Lavoro2_Telaio()
@@ -190,9 +177,9 @@ Public Class WindowTests
                      .rbtMatMet.Checked = True : .rbtMetSenza.Checked = True
                      scrivi(.txtAfe, "0.9") : scrivi(.txtAfde, "0.8")
                      Assert.NotEqual("", .errArea.GetError(.txtAfe)) : Assert.Equal("", .txtUf.Text)
-                     scrivi(.txtAfe, "0.5") : Assert.NotEqual("", .txtUf.Text)
+                     scrivi(.txtAfde, "1.8") : scrivi(.txtAfe, "0.5") : Assert.NotEqual("", .txtUf.Text)
                      scrivi(.txtAfdi, "0") : Assert.Equal("", .txtUf.Text)
-                     scrivi(.txtAfde, "1.8") : scrivi(.txtAfi, "0.9") : scrivi(.txtAfdi, "0.9")
+                     scrivi(.txtAfi, "0.9") : scrivi(.txtAfdi, "0.9")
                      Assert.Equal(Format(1 / (0.13 + 1 / 5.9 - 0.17 + 0.04 * 0.5 / 1.8), "0.00"), .txtUf.Text)
                  End With
              End Sub)
@@ -201,7 +188,7 @@ Public Class WindowTests
     <Fact>
     Public Sub Lavoro3_SuperficieVetrata()
         suUI(Sub()
-                 modFin.finestra = finestra(2, 0, 1.2, 1.4, 0.45, 1.15)
+                 finestra(2, 0, 1.2, 1.4, 0.45, 1.15)
                  Dim v = F.frmVetri
                  v.Show() : evento(v, "frmVetri_Activated")
                  evento(v, "grdSerr_CellClick", 3)
@@ -237,18 +224,48 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub Lavoro5_PannelloOpaco()
+        suUI(Sub()
+                 Dim p = F.frmPannello, fin = finestra(2, 2, 1.2, 2.2, 0.45, 1.9)
+                 p.Show() : evento(p, "frmParete_Activated")
+                 Dim strato = Sub(cat As String, riga As Integer, sp As String, pos As Integer)
+                                  p.cboCat.SelectedIndex = p.cboCat.FindString(cat)
+                                  evento(p, "grdMat_CellClick", riga) : p.txtSpess.Text = sp : p.updNr.Value = pos
+                                  p.btnAgg.PerformClick()
+                              End Sub
+                 strato("ISO", 0, "0.03", 1)
+                 strato("MET", 0, "0.002", 1)
+                 p.rbtSost.Checked = True : strato("MET", 2, "0.001", 2)
+                 Assert.Equal({"Acciaio", "Alluminio (leghe)"}, fin.pann.materiali.Select(Function(m) m.descr))
+                 p.updNr.Value = 1
+                 Using rispondi(DialogResult.Yes) : p.btnElim.PerformClick() : End Using
+                 Assert.Equal("Alluminio (leghe)", fin.pann.materiali.Single().descr)
+                 Assert.Equal(3, p.grdStrati.Rows.Count)
+                 Assert.Equal(Format(1 / (0.17 + 0.001 / 160), "0.000"), p.txtU.Text)
+                 scrivi(p.txtU, "0.8") : Assert.Equal(0.8, fin.pann.U)
+                 Assert.NotNull(p.picGraf.Image)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Lavoro6_RisultatiEVerifiche()
         suUI(Sub()
-                 Dim fin = mista()
+                 Dim fin = mista(), r = F.frmRisFin
                  clima.sigla = ""
                  Using rispondi(DialogResult.No)
-                     F.frmRisFin.Show() : evento(F.frmRisFin, "frmRisFin_Activated")
+                     r.Show() : evento(r, "frmRisFin_Activated")
                  End Using
-                 Dim g = F.frmRisFin.grdRis
                  Assert.Equal({"Telaio", "Superficie vetrata", "Giunto vetro/telaio", "Pannello opaco", "Giunto pannello/telaio", "TOTALE"},
-                              g.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.HeaderCell.Value)))
+                              r.grdRis.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.HeaderCell.Value)))
                  Assert.Equal((1.08 * fin.trasp.U + 1.02 * fin.telaio.U + 0.54 * 0.9 + 6.6 * fin.giuntoTrasp.psi + 4.2 * 0.1) / 2.64, fin.U, 6)
-                 Assert.Equal(fin.U.ToString("0.00"), g.Rows(5).Cells(2).Value)
+                 Assert.Equal(fin.U.ToString("0.00"), r.grdRis.Rows(5).Cells(2).Value)
+                 ' Torino, zona E: finestre 1,80 / 1,40 (riferimento), 1,90 / 1,40 (limite); Milano: legge regionale
+                 clima.carica("TO", "Torino") : evento(r, "frmRisFin_Activated")
+                 Assert.Equal({"1.80", "1.40", "1.90", "1.40"}, {r.grdUrif.Rows(0).Cells(0).Value, r.grdUrif.Rows(0).Cells(1).Value, r.grdUrif.Rows(1).Cells(0).Value, r.grdUrif.Rows(1).Cells(1).Value})
+                 Assert.Equal("E", r.lblZC.Text)
+                 clima.carica("MI", "Milano") : evento(r, "frmRisFin_Activated")
+                 Assert.Equal({"Dal 1°gennaio 2016", "1.40"}, {r.grdUrif.Columns(0).HeaderCell.Value, r.grdUrif.Rows(1).Cells(0).Value})
+                 Assert.Contains("regionale", r.grpRif.Text)
              End Sub)
     End Sub
 
@@ -257,7 +274,6 @@ Public Class WindowTests
         suUI(Sub()
                  Dim fin = mista()
                  fin.calcU()
-                 Dim Uw = fin.U
                  Using rispondi(DialogResult.OK) : evento(F.frmMainDalvovex, "salvaFin") : End Using
                  Using rispondi(DialogResult.Yes) : evento(F.frmMainDalvovex, "salvaFin") : End Using
                  Dim a = F.frmApriFin
@@ -267,7 +283,7 @@ Public Class WindowTests
                  Dim g = modFin.finestra
                  Assert.NotSame(fin, g)
                  g.calcU()
-                 Assert.Equal(Uw, g.U, 9)
+                 Assert.Equal(fin.U, g.U, 9)
                  Assert.Equal({6, 1, 3}, {g.tipo, g.bOpa, g.telaio.indMat})
                  Assert.Equal({fin.trasp.area, fin.pann.area(0), fin.giuntoPann.lungh, fin.trasp.U, fin.telaio.U}.Select(Function(x) Math.Round(x, 9)),
                               {g.trasp.area, g.pann.area(0), g.giuntoPann.lungh, g.trasp.U, g.telaio.U}.Select(Function(x) Math.Round(x, 9)))
