@@ -421,11 +421,12 @@ Namespace Global.MigraDoc.Rendering
             Next
         End Sub
 
-        Friend Shared Sub Pdf(g As XGraphics, ops As List(Of Op), opz As XPdfFontOptions)
+        ' opz(0) WinAnsi, opz(1) Unicode: text outside Latin-1 (Symbol's Greek) always takes Unicode.
+        Friend Shared Sub Pdf(g As XGraphics, ops As List(Of Op), opz As XPdfFontOptions())
             For Each o In ops
                 Dim c = XColor.FromArgb(o.Argb)
                 Select Case o.K
-                    Case "T"c : g.DrawString(o.S, Caratteri.XF(o.Dimen, o.Stile, opz), New XSolidBrush(c), o.X, o.Y)
+                    Case "T"c : g.DrawString(o.S, Caratteri.XF(o.Dimen, o.Stile, opz(If(o.S.Any(Function(ch) AscW(ch) > 255), 1, 0))), New XSolidBrush(c), o.X, o.Y)
                     Case "R"c : g.DrawRectangle(New XSolidBrush(c), o.X, o.Y, o.W, o.H)
                     Case "L"c : g.DrawLine(New XPen(c, o.Dimen), o.X, o.Y, o.X + o.W, o.Y + o.H)
                     Case "I"c : g.DrawImage(XImage.FromFile(o.S), o.X, o.Y, o.W, o.H)
@@ -456,15 +457,16 @@ Namespace Global.MigraDoc.Rendering
     End Class
 
     Public Class PdfDocumentRenderer
-        Private ReadOnly mIncorpora As PdfFontEmbedding
-        ' PDFsharp 6 writes every font Unicode-encoded, so the unicode flag changes nothing.
+        Private ReadOnly mUnicode As Boolean, mIncorpora As PdfFontEmbedding
         Public Sub New(unicode As Boolean, embedding As PdfFontEmbedding)
+            mUnicode = unicode
             mIncorpora = embedding
         End Sub
         Public Property Document As Document
         Public ReadOnly Property PdfDocument As New PdfDocument
         Public Sub RenderDocument()
-            Dim opz As New XPdfFontOptions(PdfFontEncoding.Unicode, mIncorpora)
+            Dim uni As New XPdfFontOptions(PdfFontEncoding.Unicode, mIncorpora)
+            Dim opz = {If(mUnicode, uni, New XPdfFontOptions(PdfFontEncoding.WinAnsi, mIncorpora)), uni}
             ' PDFsharp's deflate writes a wrong zlib checksum under Mono, so streams stay plain.
             PdfDocument.Options.NoCompression = True
             PdfDocument.Options.CompressContentStreams = False
