@@ -54,9 +54,9 @@ Public Class frmApriFin
     End Sub
 
     Private Sub btnAnnulla_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAnnulla.Click
-        ' The form is hidden, not closed, so the same instance is reused and reloads on its next
-        ' activation.
-        Me.Hide()
+        ' A modal dialog is not disposed when closed, so the same instance is reused and reloads on
+        ' its next activation.
+        Me.Close()
     End Sub
 
     Private Sub btnElim_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnElim.Click
@@ -137,6 +137,7 @@ Public Class frmApriFin
                 .Afdi = Val(VirgPunto(pagineMat("AsvI").ToString))
                 .U = Val(VirgPunto(pagineMat("Uf").ToString))
             End With
+            finestra.pann.area(0) = finestra.area - Val(VirgPunto(pagineMat("Af").ToString))
         End If
         pagineMat.Close()
 
@@ -175,6 +176,9 @@ Public Class frmApriFin
                 .nrVetri = pagineMat("nrVetri")
                 .incl = Val(VirgPunto(pagineMat("incl").ToString))
                 .U = Val(VirgPunto(pagineMat("Ug").ToString))
+                .area = Val(VirgPunto(pagineMat("Ag").ToString))
+                finestra.pann.area(0) -= .area
+                finestra.calcArea()
             End With
         End If
         pagineMat.Close()
@@ -192,6 +196,7 @@ Public Class frmApriFin
             With giunto
                 If pagineMat("tipo") = 1 Then .bMiglio = pagineMat("bMiglio")
                 .psi = Val(VirgPunto(pagineMat("psi").ToString))
+                .lungh = Val(VirgPunto(pagineMat("lungh").ToString))
             End With
         End While
         pagineMat.Close()
@@ -234,7 +239,7 @@ Public Class frmApriFin
         pagineMat.Close()
 
         ' frmGeom is shown before aggiorna so it redraws with the loaded window.
-        Me.Hide()
+        Me.Close()
         frmMainDalvovex.btnGeom.BackColor = colGiallo
         frmGeom.Show()
         frmGeom.aggiorna()
