@@ -16,12 +16,12 @@ Public Class CondensationTests
     End Function
 
     ' strati dall'esterno: (spessore [m], lambda [W/mK], mu)
-    Private Shared Function Parete(ByVal ParamArray s() As Double) As clsParete
-        Dim p As New clsParete(Milano())
+    Private Shared Function Parete(ByVal c As clsClima, ByVal ParamArray s() As Double) As clsParete
+        Dim p As New clsParete(If(c, Milano()))
         For i As Integer = 0 To s.Length - 1 Step 3
             p.materiali.Add(New clsMateriale With {.cat = "VAR", .spess = s(i), .lambda = s(i + 1), .mu = s(i + 2)})
         Next
-        p.Rse = 0.04 : p.Rsi = 0.13 : p.U = 0.3
+        p.calcTot()
         Return p
     End Function
 
@@ -35,7 +35,7 @@ Public Class CondensationTests
 
     ' mattone, lana minerale, barriera al vapore (sd 100 m), cartongesso
     Private Shared Function BarrieraInterna() As clsParete
-        Return Parete(0.25, 0.4, 10, 0.1, 0.04, 1, 0.0002, 0.2, 500000, 0.0125, 0.25, 10)
+        Return Parete(Nothing, 0.25, 0.4, 10, 0.1, 0.04, 1, 0.0002, 0.2, 500000, 0.0125, 0.25, 10)
     End Function
 
     <Fact>
@@ -65,8 +65,8 @@ Public Class CondensationTests
     End Sub
 
     ' membrana esterna sd 3 m, lana minerale, mattone: condensa d'inverno sotto la membrana, asciuga a luglio
-    Private Shared Function MembranaEsterna() As clsParete
-        Return Parete(0.003, 0.2, 1000, 0.1, 0.04, 1, 0.2, 0.4, 10)
+    Private Shared Function MembranaEsterna(Optional ByVal c As clsClima = Nothing) As clsParete
+        Return Parete(c, 0.003, 0.2, 1000, 0.1, 0.04, 1, 0.2, 0.4, 10)
     End Function
 
     <Fact>
@@ -90,7 +90,7 @@ Public Class CondensationTests
 
     <Fact>
     Public Sub BarrieraEsternaNonAsciuga()
-        Dim g As clsGlaser = Glaser(Parete(0.0002, 0.2, 500000, 0.1, 0.04, 1, 0.0125, 0.25, 10))
+        Dim g As clsGlaser = Glaser(Parete(Nothing, 0.0002, 0.2, 500000, 0.1, 0.04, 1, 0.0125, 0.25, 10))
         Dim it As clsInterfaccia = g.interfacce(1)
         Assert.True(g.parete.bCond)
         Assert.True(it.Ma(12) > 0 And it.Ma(24) > it.Ma(12))
@@ -108,19 +108,57 @@ Public Class CondensationTests
         Assert.Equal(0.01, g.interfacce(2).spess, 9)
     End Sub
 
-    ' Condensa accumulata: la tabella di scriviCond per l'interfaccia 1 (mesi da ottobre)
+    ' I tre lavori nei loro form, con la località Milano di anit.db e la parete con la membrana esterna.
+    Private Shared Function Prepara() As EvsaLin.My.MyProject.MyForms
+        Dim f = EvsaLin.My.MyProject.Forms
+        f.frmMainDalvovex.Show()
+        EvsaLin.modPan.clima.carica("MI", "Milano")
+        EvsaLin.modPan.parete = MembranaEsterna(EvsaLin.modPan.clima)
+        Return f
+    End Function
+
     <Fact>
-    Public Sub TabellaCondensaAccumulata()
-        Dim g As clsGlaser = Glaser(MembranaEsterna())
-        Dim grd As New DataGridView
-        grd.Columns.Add("colMese", "Mese")
-        grd.Rows.Add(12)
-        EvsaLin.modPan.scriviCond(grd, g)
-        Assert.Equal(4, grd.Columns.Count)
-        Assert.Equal(Drawing.Color.Yellow, grd.Rows(3).Cells("Interfaccia1").Style.BackColor)
-        Assert.Equal(Drawing.Color.Cyan, grd.Rows(6).Cells("Interfaccia1").Style.BackColor)
-        Assert.Equal(g.interfacce(1).Ma(5), grd.Rows(4).Cells("CondAcc1").Value)
-        Assert.Equal(g.interfacce(1).t1, grd.Rows(9).Cells("Giorni1").Value)
+    Public Sub VerificaSuperficiale()
+        Dim f = Prepara().frmFattTemp
+        f.Show()
+        ' Milano, zona E: da ottobre ad aprile; gennaio critico; R = 3,19 > ResMin80
+        Assert.Equal(7, f.grdMesi.Rows.Count)
+        Assert.Equal("Gennaio", f.grdMesi.Rows(3).HeaderCell.Value)
+        Assert.Equal(Drawing.Color.LightYellow, f.grdMesi.Rows(3).Cells(3).Style.BackColor)
+        Assert.Equal("Gennaio", f.grdRis.Rows(0).Cells(1).Value)
+        Assert.Equal("3.19 m²K/W", f.grdRis.Rows(3).Cells(1).Value)
+        Assert.Equal("Verifica superata", f.lblVerifica.Text)
+        f.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub VerificaInterstizialeECondensaAccumulata()
+        Dim f = Prepara()
+        Dim p = f.frmPress
+        p.Show()
+        ' interfaccia 1 (membrana / lana): condensa a gennaio (riga 7), evapora ad aprile (riga 13)
+        Assert.Equal(14, p.grdPress.Columns.Count)
+        Assert.Equal(Drawing.Color.Yellow, p.grdPress.Rows(7).Cells(1).Style.BackColor)
+        Assert.Equal(Drawing.Color.Cyan, p.grdPress.Rows(13).Cells(1).Style.BackColor)
+        Assert.Equal(p.grdPress.Rows(6).Cells(1).Value, p.grdPress.Rows(7).Cells(1).Value)
+        Assert.True(p.btnCond.Enabled)
+        ' mesi della relazione: quelli che finiscono con condensa; il mese in cui asciuga no
+        Dim ma = Glaser(EvsaLin.modPan.parete, 0.25).interfacce(1).Ma
+        Dim k As Integer = Enumerable.Range(2, 11).First(Function(x) ma(x) = 0 And ma(x - 1) > 0)
+        Dim chk = Function(m As Integer) p.grpMesi.Controls.OfType(Of CheckBox).First(Function(b) CInt(b.Tag) = (m + 8) Mod 12 + 1).Checked
+        Assert.True(chk(k - 1))
+        Assert.False(chk(k))
+        p.btnCond.PerformClick()
+        Dim c = f.frmCond
+        Assert.True(c.Visible)
+        Assert.Equal(4, c.grdCond.Columns.Count)
+        Assert.Equal(Drawing.Color.Yellow, c.grdCond.Rows(3).Cells("Interfaccia1").Style.BackColor)
+        Assert.Equal(Drawing.Color.Cyan, c.grdCond.Rows(6).Cells("Interfaccia1").Style.BackColor)
+        ' i giorni per asciugare, nel mese in cui l'accumulo torna a zero
+        Assert.Single(c.grdCond.Rows.Cast(Of DataGridViewRow), Function(r) TypeOf r.Cells("Giorni1").Value Is Double)
+        Assert.Equal("Verifica superata", c.lblVerifica.Text)
+        Assert.NotNull(c.picCond.Image)
+        c.Hide()
     End Sub
 
 End Class
