@@ -85,7 +85,7 @@ Sub scriviCond(ByRef grd As DataGridView, ByRef vap As clsGlaser)
                     End If
                 Next
 
-                If intf.Ma(10) > 0 Then
+                If intf.Ma(12) > 0 Then
                     .Rows(11).Cells("CondAcc" & i).Style.BackColor = Color.Red
                 End If
 

@@ -95,7 +95,8 @@ Public Class CondensationTests
         Assert.True(g.parete.bCond)
         Assert.True(it.Ma(12) > 0 And it.Ma(24) > it.Ma(12))
         Assert.Equal(120, g.nrMesi)
-        Assert.Equal(g.MaMax, it.Ma.Max())
+        ' MaMax: il massimo del primo anno, quello che graficoCond disegna
+        Assert.Equal(it.Ma.Take(13).Max(), g.MaMax)
     End Sub
 
     <Fact>
@@ -108,12 +109,13 @@ Public Class CondensationTests
         Assert.Equal(0.01, g.interfacce(2).spess, 9)
     End Sub
 
-    ' I tre lavori nei loro form, con la località Milano di anit.db e la parete con la membrana esterna.
+    ' I tre lavori nei loro form, con la località Milano di anit.db e una parete con membrana bituminosa
+    ' esterna (sd 200 m), lana minerale e cartongesso: condensa d'inverno, asciuga ad agosto.
     Private Shared Function Prepara() As EvsaLin.My.MyProject.MyForms
         Dim f = EvsaLin.My.MyProject.Forms
         f.frmMainDalvovex.Show()
         EvsaLin.modPan.clima.carica("MI", "Milano")
-        EvsaLin.modPan.parete = MembranaEsterna(EvsaLin.modPan.clima)
+        EvsaLin.modPan.parete = Parete(EvsaLin.modPan.clima, 0.004, 0.23, 50000, 0.1, 0.04, 1, 0.0125, 0.25, 10)
         Return f
     End Function
 
@@ -121,12 +123,12 @@ Public Class CondensationTests
     Public Sub VerificaSuperficiale()
         Dim f = Prepara().frmFattTemp
         f.Show()
-        ' Milano, zona E: da ottobre ad aprile; gennaio critico; R = 3,19 > ResMin80
+        ' Milano, zona E: da ottobre ad aprile; gennaio critico; R = 2,74 > ResMin80
         Assert.Equal(7, f.grdMesi.Rows.Count)
         Assert.Equal("Gennaio", f.grdMesi.Rows(3).HeaderCell.Value)
         Assert.Equal(Drawing.Color.LightYellow, f.grdMesi.Rows(3).Cells(3).Style.BackColor)
         Assert.Equal("Gennaio", f.grdRis.Rows(0).Cells(1).Value)
-        Assert.Equal("3.19 m²K/W", f.grdRis.Rows(3).Cells(1).Value)
+        Assert.Equal("2.74 m²K/W", f.grdRis.Rows(3).Cells(1).Value)
         Assert.Equal("Verifica superata", f.lblVerifica.Text)
         f.Hide()
     End Sub
@@ -137,7 +139,7 @@ Public Class CondensationTests
         Dim p = f.frmPress
         p.Show()
         ' interfaccia 1 (membrana / lana): condensa a gennaio (riga 7), evapora ad aprile (riga 13)
-        Assert.Equal(14, p.grdPress.Columns.Count)
+        Assert.Equal(13, p.grdPress.Columns.Count)
         Assert.Equal(Drawing.Color.Yellow, p.grdPress.Rows(7).Cells(1).Style.BackColor)
         Assert.Equal(Drawing.Color.Cyan, p.grdPress.Rows(13).Cells(1).Style.BackColor)
         Assert.Equal(p.grdPress.Rows(6).Cells(1).Value, p.grdPress.Rows(7).Cells(1).Value)
@@ -156,6 +158,8 @@ Public Class CondensationTests
         Assert.Equal(Drawing.Color.Cyan, c.grdCond.Rows(6).Cells("Interfaccia1").Style.BackColor)
         ' i giorni per asciugare, nel mese in cui l'accumulo torna a zero
         Assert.Single(c.grdCond.Rows.Cast(Of DataGridViewRow), Function(r) TypeOf r.Cells("Giorni1").Value Is Double)
+        ' a fine settembre non resta condensa: settembre non è rosso
+        Assert.NotEqual(Drawing.Color.Red, c.grdCond.Rows(11).Cells("CondAcc1").Style.BackColor)
         Assert.Equal("Verifica superata", c.lblVerifica.Text)
         Assert.NotNull(c.picCond.Image)
         c.Hide()

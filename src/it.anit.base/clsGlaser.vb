@@ -98,7 +98,7 @@ Namespace Global.it.anit.base
                         prec = k
                     End If
                     it.Ma(j) = Ma(k)
-                    If Ma(k) > MaMax Then MaMax = Ma(k)
+                    If j <= 12 AndAlso Ma(k) > MaMax Then MaMax = Ma(k)
                 Next
                 If j <= 12 Then
                     For k As Integer = 0 To N : interfacce(k).Press(m) = p(k) : Next
