@@ -17,7 +17,7 @@ Public Class frmFattTemp
     End Sub
 
     ''' <summary>
-    ''' Ricalcola la verifica a ogni attivazione: mesi di riscaldamento da ottobre, mese critico di
+    ''' Ricalcola la verifica a ogni attivazione: mesi della verifica da ottobre, mese critico di
     ''' ciascun criterio in giallo; esito secondo il criterio della muffa.
     ''' </summary>
     Private Sub frmFattTemp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
@@ -30,7 +30,7 @@ Public Class frmFattTemp
             .Rows.Clear()
             For i As Integer = 0 To 11
                 Dim m As Integer = (i + 9) Mod 12 + 1
-                If clima.risc(m) > 0 Then
+                If cs.meseVerifica(m) Then
                     Dim r As DataGridViewRow = .Rows(.Rows.Add(cs.TsupMin100(m).ToString("0.0"), cs.FattTemp100(m).ToString("0.000"), cs.TsupMin80(m).ToString("0.0"), cs.FattTemp80(m).ToString("0.000")))
                     r.HeaderCell.Value = mese(m)
                     For c As Integer = 0 To 3

@@ -40,7 +40,10 @@ Public Class CondensationTests
 
     <Fact>
     Public Sub MeseCriticoEFattoreDiTemperatura()
-        Dim p As clsParete = BarrieraInterna()
+        ' luglio in riscaldamento (zona F) ma più caldo dell'interno: fuori dalla verifica
+        Dim c As clsClima = Milano()
+        c.risc(7) = 31
+        Dim p As clsParete = Parete(c, 0.25, 0.4, 10, 0.1, 0.04, 1)
         p.condSup.calcola()
         With p.condSup
             ' gennaio, il mese più freddo: 20 °C e 65 % danno 1519 Pa; a 80 % Tsi,min = 16,69 °C
@@ -48,7 +51,7 @@ Public Class CondensationTests
             Assert.Equal(16.69, .TsupMin80(1), 2) : Assert.Equal(13.22, .TsupMin100(1), 2)
             Assert.Equal((16.69 - 1.7) / (20 - 1.7), .fRsiMax80, 3)
             Assert.Equal(0.25 / (1 - .fRsiMax80), .ResMin80, 6)
-            Assert.Equal(0, .TsupMin80(6))
+            Assert.Equal(0, .TsupMin80(6)) : Assert.Equal(0, .FattTemp80(7))
         End With
     End Sub
 

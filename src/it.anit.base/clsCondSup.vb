@@ -30,6 +30,12 @@ Namespace Global.it.anit.base
             Return If(mClima.risc(m) > 0, 0.65 * Psat(20), mClima.Pe(m))
         End Function
 
+        ' Mesi della verifica superficiale: di riscaldamento e con l'esterno più freddo dell'interno
+        ' (il fattore di temperatura è definito solo per Ti > Te).
+        Friend Function meseVerifica(ByVal m As Integer) As Boolean
+            Return mClima.risc(m) > 0 AndAlso mClima.Te(m) < Ti(m)
+        End Function
+
         ' Pressione di saturazione [Pa] e sua inversa (UNI EN ISO 13788, appendice E)
         Public Shared Function Psat(ByVal T As Double) As Double
             If T >= 0 Then Return 610.5 * Math.Exp(17.269 * T / (237.3 + T))
@@ -53,7 +59,7 @@ Namespace Global.it.anit.base
             IndMese100 = 0 : IndMese80 = 0
             For m As Integer = 1 To 12
                 TsupMin100(m) = 0 : FattTemp100(m) = 0 : TsupMin80(m) = 0 : FattTemp80(m) = 0
-                If mClima.risc(m) > 0 Then
+                If meseVerifica(m) Then
                     Dim Te As Double = mClima.Te(m)
                     TsupMin100(m) = Tsat(Pi(m))
                     TsupMin80(m) = Tsat(Pi(m) / 0.8)
