@@ -1,6 +1,100 @@
 Imports System.Numerics
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports EvsaLin
 
 Public Class StructureTests
+
+    Private Shared ReadOnly Property F As EvsaLin.My.MyProject.MyForms
+        Get
+            Return EvsaLin.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Shared Sub evento(o As Object, nome As String, Optional riga As Integer = 0)
+        o.GetType().GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, {o, New DataGridViewCellEventArgs(0, riga)})
+    End Sub
+
+    ' Agisce sul prossimo form di quel tipo mostrato (uno modale blocca chi lo apre).
+    Private Shared Sub alProssimo(tipo As String, azione As Action(Of Form))
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each x As Form In Application.OpenForms
+                                   If x.GetType.Name = tipo AndAlso x.Visible Then t.Stop() : azione(x) : Exit For
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    ' Definisci struttura: mattoni semipieni 12 cm, intercapedine non ventilata 5 cm, forati 8 cm, con
+    ' l'archivio utente in una copia nuova del modello.
+    Private Shared Function componi() As frmParete
+        Dim db = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString & ".mdb")
+        F.frmMainDalvovex.Show()
+        IO.File.Copy(IO.Path.Combine(percorsoAppl, "DATI", "modUte.mdb"), db)
+        connUte = GetType(frmParete).Assembly.CreateInstance("System.Data.OleDb.OleDbConnection")
+        connUte.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & db & "; Jet OLEDB:Database Password=" & psswd
+        connUte.Open()
+        parete = New clsParete(clima)
+        Dim p = F.frmParete
+        p.Show()
+        For Each s In {({6, 2, 120}), ({11, 0, 50}), ({6, 0, 80})}
+            p.cboCat.SelectedIndex = s(0)
+            evento(p, "grdMat_CellClick", s(1))
+            p.txtSpess.Text = (s(2) / 1000).ToString(Globalization.CultureInfo.InvariantCulture)
+            p.updNr.Value = parete.materiali.Count + 1
+            p.btnAgg.PerformClick()
+        Next
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub Lavoro1_ComponiParete()
+        Dim p = componi()
+        Assert.Equal({"MUR", "INA", "MUR"}, parete.materiali.Select(Function(m) m.cat))
+        Assert.Equal({"0.250", "260.06", "260.06", "0.77", "1.294"}, p.grdRis.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value))
+        Assert.Equal("0.183", p.grdStrati.Rows(2).Cells(8).Value)
+        Assert.Equal({"0.751", "0.581", "6h 20'", "46.46", "93.46"}, p.grdDin.Rows.Cast(Of DataGridViewRow).Skip(1).Take(5).Select(Function(r) r.Cells(0).Value))
+    End Sub
+
+    <Fact>
+    Public Sub Lavoro2_SalvaRiapriElimina_ElementoInterno()
+        Dim p = componi()
+        p.chkInt.Checked = True
+        Dim U = parete.U
+        alProssimo("frmSalva", Sub(s)
+                                   DirectCast(s, frmSalva).txtDescr.Text = "Interna i4"
+                                   DirectCast(s, frmSalva).btnOK.PerformClick()
+                               End Sub)
+        F.frmMainDalvovex.GetType.GetMethod("mnuItemSalvaOpa_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.frmMainDalvovex, {Nothing, EventArgs.Empty})
+        parete = New clsParete(clima)
+        Dim a = F.frmApriPar
+        a.GetType.GetMethod("aggiornaPar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(a, Nothing)
+        evento(a, "grdPar_CellClick")
+        evento(a, "btnApri_Click")
+        Assert.Equal({"Interna i4", "1"}, {parete.descr, parete.bSupE.ToString})
+        Assert.Equal(U, parete.U, 9)
+        Assert.Equal(3, parete.materiali.Count)
+        alProssimo("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.Yes)
+        evento(a, "btnElim_Click")
+        Assert.Equal(0, a.grdPar.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Lavoro3_SimulazioneGiornalieraEsporta()
+        componi()
+        Dim d = F.frmDina
+        d.Show()
+        d.btnCalc.PerformClick()
+        Assert.Equal(parete.Yie, CDbl(d.lblYieA.Text), 2)
+        Assert.Equal("6h 20'", d.lblPhiA.Text)
+        Dim ris = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "/Software ANIT/PAN5/ris.txt"
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(ris))
+        IO.File.Delete(ris)
+        alProssimo("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.OK)
+        d.btnExp.PerformClick()
+        Assert.Equal("Temperatura", IO.File.ReadLines(ris).First)
+    End Sub
 
     Private Shared Function strato(cat As String, sp As Double, lambda As Double, rho As Double, c As Double) As clsMateriale
         Return New clsMateriale With {.cat = cat, .spess = sp, .lambda = lambda, .rho = rho, .C = c, .mu = 10, .epsEst = 0.9, .epsInt = 0.9}
