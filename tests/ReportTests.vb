@@ -1,3 +1,4 @@
+Imports System.Drawing.Printing
 Imports System.Windows.Forms
 Imports MigraDoc.DocumentObjectModel.IO
 
@@ -21,17 +22,62 @@ Public Class ReportTests
         btn.PerformClick()
     End Sub
 
-    Private Shared Function Trova(Of T As Control)(c As Control, Optional cond As Func(Of T, Boolean) = Nothing) As T
+    Private Shared Function Trova(Of T As Control)(c As Control, cond As Func(Of T, Boolean)) As T
         For Each x As Control In c.Controls
-            If TypeOf x Is T AndAlso (cond Is Nothing OrElse cond(DirectCast(x, T))) Then Return DirectCast(x, T)
+            If TypeOf x Is T AndAlso cond(DirectCast(x, T)) Then Return DirectCast(x, T)
             Dim r = Trova(Of T)(x, cond)
             If r IsNot Nothing Then Return r
         Next
         Return Nothing
     End Function
 
+    Private Shared Function FileTemp(ext As String) As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), "rep" & Guid.NewGuid().ToString("N") & ext)
+    End Function
+
+    ' Milano chosen in frmClima, with a humid summer (80 % outside): behind a polyethylene barrier
+    ' outside rock wool condensate is left at the end of September.
+    Private Shared Function RelazioneParete() As EvsaLin.frmRtfRep
+        Dim f = EvsaLin.My.MyProject.Forms
+        f.frmMainDalvovex.Show()
+        With f.frmClima
+            .cboProv.SelectedIndex = .cboProv.FindString("Milano")
+            .cboCom.SelectedIndex = .cboCom.FindStringExact("Milano")
+        End With
+        Dim c = EvsaLin.modPan.clima
+        For m = 5 To 9
+            c.Pe(m) = 0.8 * clsCondSup.Psat(c.Te(m))
+        Next
+        Dim p As New clsParete(c) With {.descr = "Parete prova"}
+        p.materiali.Add(New clsMateriale With {.cat = "IMP", .descr = "Barriera al vapore in polietilene", .spess = 0.001, .rho = 920, .lambda = 0.33, .C = 2200, .mu = 100000})
+        p.materiali.Add(New clsMateriale With {.cat = "ISO", .descr = "Pannello in lana di roccia", .spess = 0.1, .rho = 100, .lambda = 0.038, .C = 1030, .mu = 1})
+        p.materiali.Add(New clsMateriale With {.cat = "INT", .descr = "Intonaco di gesso", .spess = 0.0125, .rho = 1200, .lambda = 0.35, .C = 1000, .mu = 10})
+        p.calcTot() : p.calcF()
+        p.bGrafMese(1) = 1
+        EvsaLin.modPan.parete = p
+        f.frmRtfRep.Show()
+        f.frmRtfRep.creaDocParete()
+        f.frmClima.cboCom.SelectedIndex = -1
+        f.frmClima.cboCom.SelectedIndex = f.frmClima.cboCom.FindStringExact("Milano")
+        Return f.frmRtfRep
+    End Function
+
     <Fact>
-    Public Sub RelazioneFinestra_MostraAreeUeVerificaLimite_EsportaRtf()
+    Public Sub RelazioneParete_DatiVerificheCondensaEVoceDiCapitolato()
+        Dim rep = RelazioneParete()
+        Dim ddl = rep.view.Ddl
+        Assert.Contains("""Struttura: Parete prova""", ddl)
+        Assert.Contains("""" & Format(EvsaLin.modPan.parete.U, "0.000") & """", ddl)
+        Assert.Contains("""Verifica trasmittanza""", ddl)
+        Assert.Contains("""Verifica del rischio di formazione di muffe superficiali""", ddl)
+        Assert.Contains("""Condensa accumulata""", ddl)
+        Assert.Contains("""VOCE DI CAPITOLATO""", ddl)
+        Assert.Contains("Resources\Logo.png", ddl)
+        rep.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RelazioneFinestra_AreeUeVerificaLimite()
         Dim f = EvsaLin.My.MyProject.Forms
         f.frmMainDalvovex.Show()
         Dim fin = EvsaLin.modFin.finestra
@@ -45,17 +91,66 @@ Public Class ReportTests
         Dim rep = f.frmRtfRep
         rep.Show()
         rep.creaDocFinestra(fin)
-
-        Dim ddl = DdlWriter.WriteToString(rep.view.Document)
+        Dim ddl = rep.view.Ddl
         Assert.Contains("Serramento: Finestra prova", ddl)
         Assert.Contains(" = 1.46 W/m²K", ddl)
         Assert.Contains("Limite verificato", ddl)
-        Dim rtf = IO.Path.Combine(IO.Path.GetTempPath(), "fin" & Guid.NewGuid().ToString("N") & ".rtf")
+        rep.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Pagine_PulsantiEcasellaLimitata_EsportaRtfEPdf()
+        Dim rep = RelazioneParete()
+        Dim n = rep.view.Renderer.FormattedDocument.PageCount
+        Assert.True(n > 2)
+        Assert.Equal("1", rep.txtPag.Text)
+        rep.btnNext.PerformClick() : Assert.Equal(2, rep.view.Page)
+        rep.btnLast.PerformClick() : Assert.Equal(n.ToString, rep.txtPag.Text)
+        rep.btnBack.PerformClick() : Assert.Equal(n - 1, rep.view.Page)
+        rep.txtPag.Text = "99" : Assert.Equal(n.ToString, rep.txtPag.Text) : Assert.Equal(n, rep.view.Page)
+        rep.btnFirst.PerformClick() : Assert.Equal(1, rep.view.Page)
+        rep.btnZoomMeno.PerformClick() : Assert.Equal(MigraDoc.Rendering.Forms.Zoom.FullPage, rep.view.Zoom)
+
+        Dim U = Format(EvsaLin.modPan.parete.U, "0.000")
+        Dim rtf = FileTemp(".rtf"), pdf = FileTemp(".pdf")
         SalvaCome(rep.btnRTF, rtf)
         Dim testo = IO.File.ReadAllText(rtf)
         Assert.StartsWith("{\rtf1", testo)
-        Assert.Contains(" = 1.46 W/m\u178?K", testo)
-        Assert.Contains("\clvmgf", testo)
+        Assert.Contains(" " & U & "}", testo)
+        Assert.Contains("\jpegblip", testo)
+        ' The PDF opens in the system viewer afterwards, which this machine may lack.
+        Try
+            SalvaCome(rep.btnPDF, pdf)
+        Catch ex As System.ComponentModel.Win32Exception
+        End Try
+        Dim b = Text.Encoding.GetEncoding(1252).GetString(IO.File.ReadAllBytes(pdf))
+        Assert.Contains("(" & U & ") Tj", b)
+        Assert.Equal(n, PdfSharp.Pdf.IO.PdfReader.Open(pdf, PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import).PageCount)
+        rep.Close()
+    End Sub
+
+    ' Prints as PrintDocument.Print does, on a bitmap: this machine may have no printer.
+    Private Class Stampa
+        Inherits MigraDoc.Rendering.Printing.MigraDocPrintDocument
+        Public Function Pagine() As Integer
+            OnBeginPrint(New PrintEventArgs)
+            Dim e As PrintPageEventArgs
+            Do
+                Pagine += 1
+                e = New PrintPageEventArgs(Drawing.Graphics.FromImage(New Drawing.Bitmap(100, 100)), Drawing.Rectangle.Empty, Drawing.Rectangle.Empty, New PageSettings)
+                OnPrintPage(e)
+            Loop While e.HasMorePages
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub TestoDdl_RileggeOgniParagrafoECella_PagineUgualiInAnteprimaEStampa()
+        Dim rep = RelazioneParete()
+        Assert.Equal(rep.view.Ddl, DdlWriter.WriteToString(rep.view.Document))
+        Dim print As New Stampa With {.Renderer = rep.view.Renderer}
+        Assert.Equal(rep.view.Renderer.FormattedDocument.PageCount, print.Pagine())
+        print.SelectedPage = 2
+        Assert.Equal(1, print.Pagine())
         rep.Close()
     End Sub
 

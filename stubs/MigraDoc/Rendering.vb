@@ -14,7 +14,7 @@ Namespace Global.MigraDoc.Rendering
     ' One drawing step in points from the page's top left: T text (Y = baseline), R filled
     ' rectangle, L line from (X, Y) to (X + W, Y + H), I image file.
     Friend Class Op
-        Friend K As Char, X, Y, W, H, Dimen As Double, S As String, Stile, Argb As Integer
+        Friend K As Char, X, Y, W, H, Dimen As Double, S As String, B As Byte(), Stile, Argb As Integer
         Friend Function Sposta(dx As Double, dy As Double) As Op
             Dim o = DirectCast(MemberwiseClone(), Op)
             o.X += dx : o.Y += dy
@@ -129,16 +129,44 @@ Namespace Global.MigraDoc.Rendering
             Return Nothing
         End Function
 
-        Friend Shared Function File(p As String) As String
-            If System.IO.File.Exists(p) Then Return p
-            p = p.Replace("\", "/")
-            Return If(System.IO.File.Exists(p), p, Nothing)
+        Private Declare Function open Lib "libc" (p As String, f As Integer) As Integer
+        Private Declare Function read Lib "libc" (fd As Integer, b As Byte(), n As IntPtr) As IntPtr
+        Private Declare Function close Lib "libc" (fd As Integer) As Integer
+
+        ' The image file's bytes, read as written or with / for \; else through libc, as under
+        ' MONO_IOMAP managed IO turns \ into / while Image.Save writes the name as given.
+        ' Nothing when no image can be read.
+        Friend Shared Function Dati(p As String) As Byte()
+            For Each q In {p, p.Replace("\", "/"), Nothing}
+                Try
+                    Dim b = If(q Is Nothing, Nativo(p), System.IO.File.ReadAllBytes(q))
+                    Immagine(b).Dispose()
+                    Return b
+                Catch
+                End Try
+            Next
+            Return Nothing
+        End Function
+
+        Private Shared Function Nativo(p As String) As Byte()
+            Dim fd = open(p, 0), ms As New MemoryStream, buf(65535) As Byte, n As Integer
+            If fd < 0 Then Return Nothing
+            Do
+                n = read(fd, buf, New IntPtr(buf.Length)).ToInt32
+                If n > 0 Then ms.Write(buf, 0, n)
+            Loop While n > 0
+            close(fd)
+            Return ms.ToArray
+        End Function
+
+        Friend Shared Function Immagine(b As Byte()) As System.Drawing.Image
+            Return System.Drawing.Image.FromStream(New MemoryStream(b))
         End Function
 
         ' Image size in points at the file's resolution, narrowed to the width available.
-        Friend Shared Function Misura(p As String, larg As Double) As SizeF
+        Friend Shared Function Misura(p As Byte(), larg As Double) As SizeF
             If p Is Nothing Then Return SizeF.Empty
-            Using im = System.Drawing.Image.FromFile(p)
+            Using im = Immagine(p)
                 Dim rx = If(im.HorizontalResolution > 1, im.HorizontalResolution, 96), ry = If(im.VerticalResolution > 1, im.VerticalResolution, 96)
                 Dim w = im.Width * 72 / rx, h = im.Height * 72 / ry
                 If w > larg Then h = h * larg / w : w = larg
@@ -154,7 +182,7 @@ Namespace Global.MigraDoc.Rendering
         Private mPag As Integer
 
         Private Class Pezzo
-            Friend S, Img As String, W, Sp, Dimen, Asc, Disc, Giu As Double, Stile, Argb As Integer, ACapo As Boolean
+            Friend S As String, Img As Byte(), W, Sp, Dimen, Asc, Disc, Giu As Double, Stile, Argb As Integer, ACapo As Boolean
         End Class
 
         Friend Sub New(doc As Document)
@@ -210,9 +238,9 @@ Namespace Global.MigraDoc.Rendering
                 Return Righe(p, Fmt.Unisci(f, p.F("Format")), larg)
             End If
             If TypeOf e Is Image Then
-                Dim b As New Blocco, fi = Fmt.File(DirectCast(e, Image).G(Of String)("Name")), sz = Fmt.Misura(fi, larg)
+                Dim b As New Blocco, fi = Fmt.Dati(DirectCast(e, Image).G(Of String)("Name")), sz = Fmt.Misura(fi, larg)
                 b.H = sz.Height
-                If fi IsNot Nothing Then b.Ops.Add(New Op With {.K = "I"c, .S = fi, .W = sz.Width, .H = sz.Height})
+                If fi IsNot Nothing Then b.Ops.Add(New Op With {.K = "I"c, .B = fi, .W = sz.Width, .H = sz.Height})
                 r.Add(b)
             End If
             Return r
@@ -240,7 +268,7 @@ Namespace Global.MigraDoc.Rendering
                     p.ACapo = True
                     l.Add(p)
                 ElseIf TypeOf e Is Image Then
-                    Dim fi = Fmt.File(DirectCast(e, Image).G(Of String)("Name")), sz = Fmt.Misura(fi, larg)
+                    Dim fi = Fmt.Dati(DirectCast(e, Image).G(Of String)("Name")), sz = Fmt.Misura(fi, larg)
                     l.Add(New Pezzo With {.Img = fi, .W = sz.Width, .Asc = sz.Height, .Sp = If(spazio, 3, 0)})
                     spazio = False
                 Else
@@ -293,7 +321,7 @@ Namespace Global.MigraDoc.Rendering
                 For Each p In r
                     x += p.Sp + If(p.Sp > 0, extra, 0)
                     If p.Img IsNot Nothing Then
-                        b.Ops.Add(New Op With {.K = "I"c, .S = p.Img, .X = x, .Y = sopra + asc - p.Asc, .W = p.W, .H = p.Asc})
+                        b.Ops.Add(New Op With {.K = "I"c, .B = p.Img, .X = x, .Y = sopra + asc - p.Asc, .W = p.W, .H = p.Asc})
                     ElseIf p.S <> "" Then
                         b.Ops.Add(New Op With {.K = "T"c, .S = p.S, .X = x, .Y = sopra + asc + p.Giu, .Dimen = p.Dimen, .Stile = p.Stile, .Argb = p.Argb})
                     End If
@@ -414,7 +442,7 @@ Namespace Global.MigraDoc.Rendering
                             g.DrawLine(p, CSng(o.X), CSng(o.Y), CSng(o.X + o.W), CSng(o.Y + o.H))
                         End Using
                     Case "I"c
-                        Using im = System.Drawing.Image.FromFile(o.S)
+                        Using im = Fmt.Immagine(o.B)
                             g.DrawImage(im, CSng(o.X), CSng(o.Y), CSng(o.W), CSng(o.H))
                         End Using
                 End Select
@@ -429,7 +457,7 @@ Namespace Global.MigraDoc.Rendering
                     Case "T"c : g.DrawString(o.S, Caratteri.XF(o.Dimen, o.Stile, opz(If(o.S.Any(Function(ch) AscW(ch) > 255), 1, 0))), New XSolidBrush(c), o.X, o.Y)
                     Case "R"c : g.DrawRectangle(New XSolidBrush(c), o.X, o.Y, o.W, o.H)
                     Case "L"c : g.DrawLine(New XPen(c, o.Dimen), o.X, o.Y, o.X + o.W, o.Y + o.H)
-                    Case "I"c : g.DrawImage(XImage.FromFile(o.S), o.X, o.Y, o.W, o.H)
+                    Case "I"c : g.DrawImage(XImage.FromStream(New MemoryStream(o.B)), o.X, o.Y, o.W, o.H)
                 End Select
             Next
         End Sub

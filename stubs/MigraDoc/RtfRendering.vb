@@ -84,9 +84,9 @@ Namespace Global.MigraDoc.RtfRendering
                 ElseIf TypeOf e Is LineBreak Then
                     sb.Append("\line ")
                 ElseIf TypeOf e Is Image Then
-                    Dim fi = Fmt.File(DirectCast(e, Image).G(Of String)("Name"))
-                    If fi Is Nothing Then Continue For
-                    Dim sz = Fmt.Misura(fi, larg), b = System.IO.File.ReadAllBytes(fi)
+                    Dim b = Fmt.Dati(DirectCast(e, Image).G(Of String)("Name"))
+                    If b Is Nothing Then Continue For
+                    Dim sz = Fmt.Misura(b, larg)
                     sb.Append("{\pict" & If(b(0) = &H89, "\pngblip", "\jpegblip") & "\picwgoal" & Tw(sz.Width) & "\pichgoal" & Tw(sz.Height) & " ")
                     sb.Append(BitConverter.ToString(b).Replace("-", "")).Append("}")
                 Else
