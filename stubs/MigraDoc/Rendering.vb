@@ -329,8 +329,17 @@ Namespace Global.MigraDoc.Rendering
                 Next
                 ris.Add(b)
             Next
+            ' Widow control: no first or last line alone on a page.
+            If ris.Count > 1 Then Lega(ris, 0)
+            If ris.Count > 1 Then Lega(ris, ris.Count - 2)
             Return ris
         End Function
+
+        Private Shared Sub Lega(l As List(Of Blocco), i As Integer)
+            l(i + 1).Metti(l(i).Ops, 0, l(i).H)
+            l(i).H += l(i + 1).H
+            l.RemoveAt(i + 1)
+        End Sub
 
         ' One block per group of rows held together by downward merges.
         Private Function Tabella(t As Table, f As DocumentObject) As List(Of Blocco)
