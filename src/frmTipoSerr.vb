@@ -80,6 +80,7 @@ Public Class frmTipoSerr
         My.Forms.frmMainDalvovex.pnlTrasp.Visible = True
         My.Forms.frmMainDalvovex.btnGeom.BackColor = colGiallo
         My.Forms.frmGeom.Show()
+        My.Forms.frmGeom.aggiorna()
         Me.Close()
     End Sub
 

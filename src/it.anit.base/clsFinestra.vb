@@ -87,7 +87,7 @@ Namespace Global.it.anit.base
         Public Sub calcArea()
             If tipo < 9 Then
                 Dim aT, lT, aP, lP, h As Double, n As Integer = nrAnte
-                mArea = mLw * mHw
+                mArea = Math.Round(mLw * mHw, 6)
                 For k As Integer = 1 To 2
                     h = If(k = 1, mHg, If(tipo > 4, mHg2, 0))
                     If h > 0 Then
@@ -98,12 +98,14 @@ Namespace Global.it.anit.base
                         End If
                     End If
                 Next
-                trasp.area = aT : giuntoTrasp.lungh = lT : pann.area(0) = aP : giuntoPann.lungh = lP
+                ' arrotondati: le misure sono in m e si scrivono come sono (tabella dei risultati, relazione)
+                trasp.area = Math.Round(aT, 6) : giuntoTrasp.lungh = Math.Round(lT, 6)
+                pann.area(0) = Math.Round(aP, 6) : giuntoPann.lungh = Math.Round(lP, 6)
             End If
             If bOpa = 0 Then pann.area(0) = 0 : giuntoPann.lungh = 0
             If bOpa = 2 Then trasp.area = 0 : giuntoTrasp.lungh = 0
             pann.areaTot = pann.area(0)
-            telaio.area = mArea - trasp.area - pann.area(0)
+            telaio.area = Math.Round(mArea - trasp.area - pann.area(0), 6)
         End Sub
 
         ''' <summary>Uw = (Ag·Ug + Af·Uf + Ap·Up + lg·ψg + lp·ψp) / Aw.</summary>
