@@ -41,9 +41,9 @@ Public Class WindowTests
     End Property
 
     Private Shared Sub apri()
-        dirUte = Path.Combine(Path.GetTempPath(), "i8" & Guid.NewGuid.ToString("N"))
+        dirUte = Path.Combine(Path.GetTempPath(), "serramentiTest")
         Directory.CreateDirectory(dirUte)
-        File.Copy(Path.Combine(dirAppl, "DATI", "modUte.mdb"), Path.Combine(dirUte, "RHTu.mdb"))
+        File.Copy(Path.Combine(dirAppl, "DATI", "modUte.mdb"), Path.Combine(dirUte, "RHTu.mdb"), True)
         connUte = Activator.CreateInstance(GetType(frmGeom).Assembly.GetType("System.Data.OleDb.OleDbConnection"))
         connUte.ConnectionString = "Data Source=" & Path.Combine(dirUte, "RHTu.mdb") & "; Jet OLEDB:Database Password=" & psswd
         connUte.Open()
