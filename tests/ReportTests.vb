@@ -55,6 +55,7 @@ Public Class ReportTests
         p.calcTot() : p.calcF()
         p.bGrafMese(1) = 1
         EvsaLin.modPan.parete = p
+        EvsaLin.modPan.TE = Nothing ' frmTempest not opened: no inertial check (other tests may leave TE set)
         f.frmRtfRep.Show()
         f.frmRtfRep.creaDocParete()
         f.frmClima.cboCom.SelectedIndex = -1
