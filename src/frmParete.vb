@@ -547,7 +547,7 @@ Public Class frmParete
         End With
     End Sub
 
-    Private Sub frmParete_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmParete_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
         If parete.bSupE = 1 Then
             chkInt.Checked = True
         Else
