@@ -60,7 +60,7 @@ Namespace Global.it.anit.base
                 Dim ur As Double = 50 * (clima.Pe(m) / clsCondSup.Psat(clima.Te(m)) + cs.Pi(m) / clsCondSup.Psat(cs.Ti(m)))
                 For k As Integer = 1 To N
                     Dim mat As clsMateriale = strati(k - 1)
-                    Z(k) = Z(k - 1) + If(mat.mu = -1, sdVar(mat, ur), mat.spEq) / nFette(k - 1)
+                    Z(k) = Z(k - 1) + If(mat.mu = -1, clsFinestra.interp(ur, mat.ur, mat.sd), mat.spEq) / nFette(k - 1)
                     fisso(k) = Ma(k) > 0 AndAlso k < N
                     p(k) = interfacce(k).PressS(m)
                 Next
@@ -111,15 +111,6 @@ Namespace Global.it.anit.base
             Next
         End Sub
 
-        ' sd di uno strato a sd variabile dalla sua tabella ur [%] / sd [m], interpolata e limitata agli estremi
-        Private Function sdVar(ByVal mat As clsMateriale, ByVal ur As Double) As Double
-            Dim n As Integer = mat.ur.Length - 1
-            If ur <= mat.ur(0) Then Return mat.sd(0)
-            For i As Integer = 1 To n
-                If ur <= mat.ur(i) Then Return mat.sd(i - 1) + (mat.sd(i) - mat.sd(i - 1)) * (ur - mat.ur(i - 1)) / (mat.ur(i) - mat.ur(i - 1))
-            Next
-            Return mat.sd(n)
-        End Function
     End Class
 
     Public Class clsInterfaccia
