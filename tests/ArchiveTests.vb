@@ -23,22 +23,6 @@ Public Class ArchiveTests
         Return c
     End Function
 
-    ''' <summary>Acts on the next form of that type shown (a modal one blocks the caller).</summary>
-    Private Shared Sub alProssimo(ByVal tipo As String, ByVal azione As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.GetType.Name = tipo AndAlso f.Visible Then t.Stop() : azione(f) : Exit Sub
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
-
-    Private Shared Sub clicRiga(ByVal frm As Form, ByVal riga As Integer)
-        frm.GetType.GetMethod("grdMat_CellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(frm, {Nothing, New DataGridViewCellEventArgs(1, riga)})
-    End Sub
-
     Private Shared Sub salva(ByVal f As frmArch, ByVal descr As String, ByVal spess As String)
         f.txtDescr.Text = descr : f.txtSpess.Text = spess : f.txtRho.Text = "30"
         f.txtLambda.Text = "0.04" : f.txtMu.Text = "2" : f.txtC.Text = "0.4"
@@ -66,7 +50,7 @@ Public Class ArchiveTests
         Assert.Equal(3, f.grdMat.Rows.Count)
         Assert.Equal("3", f.grdMat.Rows(2).HeaderCell.Value)
 
-        clicRiga(f, 2)
+        evento(f, "grdMat_CellClick", 2)
         Assert.Equal("Sughero", f.txtDescr.Text)
         Assert.Equal("0.040", f.txtSpess.Text)
         alProssimo("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.Yes)
@@ -74,7 +58,7 @@ Public Class ArchiveTests
         Assert.Equal(3, f.grdMat.Rows.Count)
         Assert.Equal("0.100", f.grdMat.Rows(1).Cells(2).Value)
 
-        clicRiga(f, 0)
+        evento(f, "grdMat_CellClick", 0)
         alProssimo("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.Yes)
         f.btnElim.PerformClick()
         Assert.Equal({"1 Lana di pecora", "2 Sughero"},
@@ -103,7 +87,7 @@ Public Class ArchiveTests
         Dim righe = p.grdMat.Rows.Cast(Of DataGridViewRow).ToList
         Assert.Equal("var", righe.Single(Function(g) g.Cells(0).Value.ToString.Contains("igrovariabile")).Cells(6).Value)
         Assert.Contains(righe, Function(g) g.Cells(0).Value.ToString.Contains("REFLEX"))
-        clicRiga(p, 3)
+        evento(p, "grdMat_CellClick", 3)
         Assert.Equal("0.0005", p.txtSpess.Text)
         p.cboCat.SelectedIndex = 6 ' MUR
         Assert.Equal("97", p.grdMat.Rows(p.grdMat.Rows.Count - 1).HeaderCell.Value)

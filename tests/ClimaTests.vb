@@ -4,11 +4,6 @@ Imports EvsaLin
 
 Public Class ClimaTests
 
-    ' Runs a form's private event handler as Windows Forms would.
-    Private Shared Sub evento(frm As Object, nome As String)
-        frm.GetType().GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
-    End Sub
-
     ' Chooses province and comune in frmClima as the user does; the main form opens anit.db.
     Private Shared Sub scegli(prov As String, comune As String)
         Dim f = Global.EvsaLin.My.MyProject.Forms.frmMainDalvovex

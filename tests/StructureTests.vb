@@ -11,21 +11,6 @@ Public Class StructureTests
         End Get
     End Property
 
-    Private Shared Sub evento(o As Object, nome As String, Optional riga As Integer = 0)
-        o.GetType().GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, {o, New DataGridViewCellEventArgs(0, riga)})
-    End Sub
-
-    ' Agisce sul prossimo form di quel tipo mostrato (uno modale blocca chi lo apre).
-    Private Shared Sub alProssimo(tipo As String, azione As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each x As Form In Application.OpenForms
-                                   If x.GetType.Name = tipo AndAlso x.Visible Then t.Stop() : azione(x) : Exit For
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
-
     ' Definisci struttura: mattoni semipieni 12 cm, intercapedine non ventilata 5 cm, forati 8 cm, con
     ' l'archivio utente in una copia nuova del modello.
     Private Shared Function componi() As frmParete
@@ -70,7 +55,7 @@ Public Class StructureTests
         parete = New clsParete(clima)
         Dim a = F.frmApriPar
         a.GetType.GetMethod("aggiornaPar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(a, Nothing)
-        evento(a, "grdPar_CellClick")
+        evento(a, "grdPar_CellClick", 0)
         evento(a, "btnApri_Click")
         Assert.Equal({"Interna i4", "1"}, {parete.descr, parete.bSupE.ToString})
         Assert.Equal(U, parete.U, 9)

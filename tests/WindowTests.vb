@@ -61,12 +61,6 @@ Public Class WindowTests
         Return t
     End Function
 
-    ' Un gestore d'evento privato del form, come lo chiama Windows Forms (riga: clic su una cella).
-    Private Shared Sub evento(o As Object, nome As String, Optional riga As Integer = -1)
-        Dim m = o.GetType().GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance)
-        m.Invoke(o, If(m.GetParameters().Length = 0, {}, {o, If(riga < 0, EventArgs.Empty, New DataGridViewCellEventArgs(0, riga))}))
-    End Sub
-
     Private Shared Sub scrivi(t As TextBox, v As String)
         t.Text = v
         t.GetType().GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(t, {New KeyEventArgs(Keys.Enter)})
