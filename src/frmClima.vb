@@ -41,6 +41,9 @@ Public Class frmClima
     Private Sub cboCom_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboCom.SelectedIndexChanged
         If cboCom.SelectedIndex < 0 Then Exit Sub
         clima.carica(mSigle(cboProv.SelectedIndex), cboCom.Text)
+        ' i limiti della zona e della regione, per tutti i moduli e le relazioni
+        defUrif(clima.zc)
+        defUlim(clima.zc, clima.regione)
         lblReg.Text = clima.regione
         lblGG.Text = clima.GG.ToString("0")
         lblZC.Text = clima.zc

@@ -363,7 +363,8 @@ Public Class frmDina
     ''' This runs every time the form is activated, so the parameters are rewritten and grafStrati
     ''' clears any hourly profiles already drawn.
     ''' </summary>
-    Private Sub frmDina_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmDina_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Me.Visible Then Return
         scriviParam()
     End Sub
 

@@ -7,7 +7,8 @@ Public Class frmGeom
     ''' The form rereads finestra each time it is activated, so changes made while another child
     ''' form was active are shown.
     ''' </summary>
-    Private Sub frmGeom_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmGeom_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Me.Visible Then Return
         aggiorna()
     End Sub
 

@@ -8,7 +8,8 @@ Public Class frmGiunti
     ''' <summary>
     ''' Runs on every activation, so values changed elsewhere are reloaded.
     ''' </summary>
-    Private Sub frmGiunti_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmGiunti_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Me.Visible Then Return
         ' Other bOpa values leave both groups unchanged; a lone panel group moves to x=30.
         Select Case finestra.bOpa
             Case 0

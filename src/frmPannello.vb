@@ -405,7 +405,8 @@ Public Class frmPannello
 
     End Sub
 
-    Private Sub frmParete_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmParete_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+        If Not Me.Visible Then Return
         ' The form refreshes on every activation, so changes made to pann elsewhere are shown.
         pann = finestra.pann
         aggiornaDati()

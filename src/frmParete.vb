@@ -351,8 +351,8 @@ Public Class frmParete
             .Rows(2).Cells(1).Value = Format(parete.Fest, "0.000")
             ' The phase shift in decimal hours is split into hours and minutes, e.g. 9.75 becomes
             ' "9h 45'".
-            .Rows(3).Cells(0).Value = Fix(parete.phi) & "h " & Format((60 * (parete.phi - Fix(parete.phi))), "0") & "'"
-            .Rows(3).Cells(1).Value = Fix(parete.phiEst) & "h " & Format((60 * (parete.phiEst - Fix(parete.phiEst))), "0") & "'"
+            .Rows(3).Cells(0).Value = Math.Round(60 * parete.phi) \ 60 & "h " & Math.Round(60 * parete.phi) Mod 60 & "'"
+            .Rows(3).Cells(1).Value = Math.Round(60 * parete.phiEst) \ 60 & "h " & Math.Round(60 * parete.phiEst) Mod 60 & "'"
             .Rows(4).Cells(0).Value = Format(parete.chiInt, "0.00")
             .Rows(4).Cells(1).Value = Format(parete.chiIntEst, "0.00")
             .Rows(5).Cells(0).Value = Format(parete.chiEst, "0.00")

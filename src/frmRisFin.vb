@@ -2,7 +2,8 @@ Imports it.anit.base
 
 Public Class frmRisFin
     Public IDfin As Integer
-    Private Sub frmRisFin_Activated(sender As System.Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub frmRisFin_Activated(sender As System.Object, e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Me.Visible Then Return
         Call modFin.finestra.calcU()
         ' pannello
         Dim riga As DataGridViewRowCollection

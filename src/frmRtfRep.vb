@@ -612,7 +612,7 @@ Public Class frmRtfRep
         rig = tab.AddRow
         rig(0).AddParagraph("Sfasamento")
         ' The same hours/minutes split as in scriviPar: 9.75 prints as "9h 45'".
-        rig(1).AddParagraph(Fix(parete.phiEst) & "h " & Format(60 * (parete.phiEst - Fix(parete.phiEst)), "0") & "'")
+        rig(1).AddParagraph(Math.Round(60 * parete.phiEst) \ 60 & "h " & Math.Round(60 * parete.phiEst) Mod 60 & "'")
 
         rig = tab.AddRow
         rig(0).AddParagraph("Orientamento")
@@ -1623,10 +1623,10 @@ Public Class frmRtfRep
 
         celli = rig(2)
         ' Decimal hours are split into whole hours and minutes: 9.75 prints as "9h 45'".
-        celli.AddParagraph(Fix(parete.phi) & "h " & Format(60 * (parete.phi - Fix(parete.phi)), "0") & "'")
+        celli.AddParagraph(Math.Round(60 * parete.phi) \ 60 & "h " & Math.Round(60 * parete.phi) Mod 60 & "'")
 
         celli = rig(4)
-        celli.AddParagraph(Fix(parete.phiEst) & "h " & Format(60 * (parete.phiEst - Fix(parete.phiEst)), "0") & "'")
+        celli.AddParagraph(Math.Round(60 * parete.phiEst) \ 60 & "h " & Math.Round(60 * parete.phiEst) Mod 60 & "'")
 
         If frmDina.EF IsNot Nothing Then
             If frmDina.EF.phiPhi > 0 Then
@@ -1637,7 +1637,7 @@ Public Class frmRtfRep
                 celli = rig(2)
                 celli.MergeRight = 3
                 celli.Format.Alignment = ParagraphAlignment.Center
-                celli.AddParagraph(Fix(frmDina.EF.phiPhi) & "h " & Format(60 * (frmDina.EF.phiPhi - Fix(frmDina.EF.phiPhi)), "0") & "'")
+                celli.AddParagraph(Math.Round(60 * frmDina.EF.phiPhi) \ 60 & "h " & Math.Round(60 * frmDina.EF.phiPhi) Mod 60 & "'")
             End If
         End If
 
@@ -1950,7 +1950,12 @@ Public Class frmRtfRep
         pdfRenderer.PdfDocument.Save(filename)
 
         ' Immediately display the PDF document in standard PDF viewer 
-        System.Diagnostics.Process.Start(filename)
+        ' (Mono cannot hand a document to the desktop's opener and raises "Access denied": xdg-open does)
+        Try
+            System.Diagnostics.Process.Start(filename)
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", """" & filename & """")
+        End Try
     End Sub
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim dr As DocumentRenderer = view.Renderer

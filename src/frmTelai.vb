@@ -6,10 +6,11 @@ Public Class frmTelai
     Private bLoading As Boolean = True
 
     Private Sub aggiorna()
-        Dim lU As Double
+        Dim lU As Double, lMat As Integer
         ' Setting the material radio buttons below raises rbtMat_CheckedChanged once Load has run,
-        ' which sets U to 0 and clears txtUf. U is kept here and written back at the end.
+        ' which sets U and indMat to 0 and clears txtUf. Both are kept here and written back at the end.
         lU = finestra.telaio.U
+        lMat = finestra.telaio.indMat
 
         'Materiale
         Select Case finestra.telaio.indMat
@@ -56,10 +57,12 @@ Public Class frmTelai
         txtAfi.Text = Format(finestra.telaio.Afi, "0.00")
         txtAfdi.Text = Format(finestra.telaio.Afdi, "0.00")
 
+        finestra.telaio.indMat = lMat
         txtUf.Text = Format(lU, "0.00")
     End Sub
 
-    Private Sub frmTelai_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmTelai_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Me.Visible Then Return
         aggiorna()
     End Sub
 

@@ -6,7 +6,8 @@ Public Class frmTempest
     ''' </summary>
     Dim bLoading As Boolean = True
     Dim theta_max As Double
-    Private Sub frmTempest_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmTempest_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Me.Visible Then Return
 
         ' Recomputes on every activation, so inputs changed in other windows are picked up, and
         ' the scale is rebuilt from zero.

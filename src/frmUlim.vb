@@ -4,7 +4,8 @@ Public Class frmUlim
     ''' Filled on Activated rather than Load so the values follow the current clima and parete
     ''' whenever the window is shown again.
     ''' </summary>
-    Private Sub frmUlim_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmUlim_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.VisibleChanged
+        If Not Me.Visible Then Return
         Me.lblLoc.Text = clima.comune & " (" & clima.sigla & ")"
         Me.lblGG.Text = clima.GG.ToString("0")
         Me.lblZC.Text = clima.zc

@@ -6,7 +6,8 @@ Public Class frmVetri
     Private indVetro, indInterc, IDvetro As Integer
     Private trasp As New clsTrasp
     Private bLoading As Boolean = True
-    Private Sub frmVetri_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmVetri_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.VisibleChanged
+        If Not Me.Visible Then Return
         ' On each activation the form reads finestra.trasp again and redraws everything from it.
         trasp = finestra.trasp
         aggiorna()

@@ -65,7 +65,9 @@ Public Class ArchiveTests
                      f.grdMat.Rows.Cast(Of DataGridViewRow).Select(Function(g) g.HeaderCell.Value & " " & g.Cells(1).Value))
         Dim cmd As Object = ole("OleDbCommand")
         cmd.Connection = modPan.connUte
-        cmd.CommandText = "SELECT * FROM materiali WHERE nome = 'Sughero' AND ind = 2"
+        cmd.CommandText = "SELECT * FROM materiali WHERE nome = ? AND ind = ?"
+        cmd.Parameters.AddWithValue("@nome", "Sughero")
+        cmd.Parameters.AddWithValue("@ind", 2)
         Dim r As Object = cmd.ExecuteReader
         r.Read()
         Assert.Equal(18L, r("tipo"))

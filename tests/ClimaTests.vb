@@ -28,13 +28,14 @@ Public Class ClimaTests
         modPan.parete = New clsParete(Nothing) With {.orient = 1, .U = 0.29, .massaSupInt = 120, .YieEst = 0.08}
         Dim f = Global.EvsaLin.My.MyProject.Forms.frmUlim
         scegli("Roma", "Roma")
-        evento(f, "frmUlim_Activated")
+        f.Show()
         ' Zone D walls: 0.34 / 0.36; Ims 305 ≥ 290, light wall checked on Yie < 0.10.
         Assert.Equal({0.34, 0.36}, {f.grdUlim.Rows(0).Cells(0).Value, f.grdUlim.Rows(0).Cells(1).Value})
         Assert.Equal(Drawing.Color.Green, f.grdYie.Rows(2).Cells(0).Style.BackColor)
         Assert.Equal(Drawing.Color.Red, f.grdYie.Rows(1).Cells(0).Style.BackColor)
+        f.Hide()
         scegli("Milano", "Milano")
-        evento(f, "frmUlim_Activated")
+        f.Show() ' shown again (Mono raises no Activated): the new locality
         ' Zone E from 2016 in Lombardia (row 0 hidden): 0.26 / 0.28; Ims 278 < 290, nothing rated.
         Assert.False(f.grdUlim.Rows(0).Visible)
         Assert.Equal({0.26, 0.28}, {f.grdUlim.Rows(1).Cells(0).Value, f.grdUlim.Rows(1).Cells(1).Value})
@@ -96,7 +97,7 @@ Public Class ClimaTests
         Dim ampiezza = Function(Fest As Double, phi As Double)
                            modPan.parete = New clsParete(Nothing) With {.Fest = Fest, .phiEst = phi, .Rse = 0.04}
                            Dim f = Global.EvsaLin.My.MyProject.Forms.frmTempest
-                           evento(f, "frmTempest_Activated")
+                           f.Show() : evento(f, "frmTempest_Activated")
                            Dim v = Enumerable.Range(0, 24).Select(Function(r) CDbl(f.grdTE.Rows(r).Cells(3).Value)).ToList()
                            Return {v.Max() - v.Min(), v.IndexOf(v.Max())}
                        End Function

@@ -1,6 +1,4 @@
-Imports System.Drawing.Printing
 Imports System.Windows.Forms
-Imports MigraDoc.DocumentObjectModel.IO
 
 Public Class ReportTests
 
@@ -35,15 +33,22 @@ Public Class ReportTests
         Return IO.Path.Combine(IO.Path.GetTempPath(), "rep" & Guid.NewGuid().ToString("N") & ext)
     End Function
 
+    ' The locality chosen in frmClima, as the user does, with no limits known before.
+    Private Shared Sub scegli(prov As String)
+        Dim f = EvsaLin.My.MyProject.Forms
+        f.frmMainDalvovex.Show()
+        Array.Clear(anitRif.Urif, 0, anitRif.Urif.Length) : Array.Clear(anitRif.Ulim, 0, anitRif.Ulim.Length)
+        With f.frmClima
+            .cboProv.SelectedIndex = .cboProv.FindString(prov)
+            .cboCom.SelectedIndex = -1 : .cboCom.SelectedIndex = 0 ' the capoluogo, chosen again where it was
+        End With
+    End Sub
+
     ' Milano chosen in frmClima, with a humid summer (80 % outside): behind a polyethylene barrier
     ' outside rock wool condensate is left at the end of September.
     Private Shared Function RelazioneParete() As EvsaLin.frmRtfRep
         Dim f = EvsaLin.My.MyProject.Forms
-        f.frmMainDalvovex.Show()
-        With f.frmClima
-            .cboProv.SelectedIndex = .cboProv.FindString("Milano")
-            .cboCom.SelectedIndex = .cboCom.FindStringExact("Milano")
-        End With
+        scegli("Milano")
         Dim c = EvsaLin.modPan.clima
         For m = 5 To 9
             c.Pe(m) = 0.8 * clsCondSup.Psat(c.Te(m))
@@ -70,6 +75,8 @@ Public Class ReportTests
         Assert.Contains("""Struttura: Parete prova""", ddl)
         Assert.Contains("""" & Format(EvsaLin.modPan.parete.U, "0.000") & """", ddl)
         Assert.Contains("""Verifica trasmittanza""", ddl)
+        Assert.Contains("""0.26 W/m²K""", ddl) ' Milano, walls: reference and limit from 2016 (Lombardia)
+        Assert.Contains("""0.28 W/m²K""", ddl)
         Assert.Contains("""Verifica del rischio di formazione di muffe superficiali""", ddl)
         Assert.Contains("""Condensa accumulata""", ddl)
         Assert.Contains("""VOCE DI CAPITOLATO""", ddl)
@@ -80,21 +87,19 @@ Public Class ReportTests
     <Fact>
     Public Sub RelazioneFinestra_AreeUeVerificaLimite()
         Dim f = EvsaLin.My.MyProject.Forms
-        f.frmMainDalvovex.Show()
+        scegli("Torino")
         Dim fin = EvsaLin.modFin.finestra
         fin.descr = "Finestra prova" : fin.tipo = 1 : fin.bOpa = 0
         fin.Lw = 1.2 : fin.Hw = 1.5 : fin.Lg = 1.0 : fin.Hg = 1.3
-        fin.telaio.area = 0.5 : fin.telaio.U = 1.8 : fin.trasp.area = 1.3 : fin.trasp.U = 1.1
-        fin.giuntoTrasp.lungh = 4.6 : fin.giuntoTrasp.psi = 0.06 : fin.area = 1.8 : fin.U = 1.456
-        EvsaLin.modPan.clima.sigla = "TO"
-        anitRif.Ulim(0, 3) = 2.0
+        fin.telaio.U = 1.8 : fin.trasp.U = 1.1 : fin.giuntoTrasp.psi = 0.06
         f.frmGeom.imgFin.Image = New Drawing.Bitmap(120, 150)
         Dim rep = f.frmRtfRep
         rep.Show()
         rep.creaDocFinestra(fin)
         Dim ddl = rep.view.Ddl
         Assert.Contains("Serramento: Finestra prova", ddl)
-        Assert.Contains(" = 1.46 W/m²K", ddl)
+        Assert.Contains(" = 1.45 W/m²K", ddl) ' (1.3·1.1 + 0.5·1.8 + 4.6·0.06) / 1.8, never computed before
+        Assert.Contains(" = 1.9 W/m²K", ddl)  ' Torino, zone E, from 2015
         Assert.Contains("Limite verificato", ddl)
         rep.Close()
     End Sub
@@ -130,28 +135,25 @@ Public Class ReportTests
         rep.Close()
     End Sub
 
-    ' Prints as PrintDocument.Print does, on a bitmap: this machine may have no printer.
-    Private Class Stampa
-        Inherits MigraDoc.Rendering.Printing.MigraDocPrintDocument
-        Public Function Pagine() As Integer
-            OnBeginPrint(New PrintEventArgs)
-            Dim e As PrintPageEventArgs
-            Do
-                Pagine += 1
-                e = New PrintPageEventArgs(Drawing.Graphics.FromImage(New Drawing.Bitmap(100, 100)), Drawing.Rectangle.Empty, Drawing.Rectangle.Empty, New PageSettings)
-                OnPrintPage(e)
-            Loop While e.HasMorePages
-        End Function
-    End Class
-
     <Fact>
-    Public Sub TestoDdl_RileggeOgniParagrafoECella_PagineUgualiInAnteprimaEStampa()
+    Public Sub Stampa_SullaStampantePredefinita()
+        ' The printer's stand-in is the cups-pdf queue (README): each job ends as a PDF in ~/PDF.
+        Dim cartella = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim prima = If(IO.Directory.Exists(cartella), IO.Directory.GetFiles(cartella), {})
         Dim rep = RelazioneParete()
-        Assert.Equal(rep.view.Ddl, DdlWriter.WriteToString(rep.view.Document))
-        Dim print As New Stampa With {.Renderer = rep.view.Renderer}
-        Assert.Equal(rep.view.Renderer.FormattedDocument.PageCount, print.Pagine())
-        print.SelectedPage = 2
-        Assert.Equal(1, print.Pagine())
+        Dim n = rep.view.Renderer.FormattedDocument.PageCount
+        alProssimo("DialogForm", Sub(d) d.DialogResult = DialogResult.OK)
+        rep.btnPrint.PerformClick()
+        Dim pagine = 0, fine = Now.AddSeconds(90)
+        Do While pagine = 0 And Now < fine
+            Threading.Thread.Sleep(500)
+            Try
+                Dim nuovo = IO.Directory.GetFiles(cartella).Except(prima).Single()
+                pagine = PdfSharp.Pdf.IO.PdfReader.Open(nuovo, PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import).PageCount
+            Catch ex As Exception ' not there yet, or still being written
+            End Try
+        Loop
+        Assert.Equal(n, pagine)
         rep.Close()
     End Sub
 

@@ -66,6 +66,27 @@ Public Class StructureTests
     End Sub
 
     <Fact>
+    Public Sub Lavoro2_ModificaDopoSalva_NuovoChiedeDiSalvare()
+        Dim p = componi()
+        alProssimo("frmSalva", Sub(s)
+                                   DirectCast(s, frmSalva).txtDescr.Text = "Parete i13"
+                                   DirectCast(s, frmSalva).btnOK.PerformClick()
+                               End Sub)
+        evento(F.frmMainDalvovex, "mnuItemSalvaOpa_Click")
+        Assert.True(parete.bSalvato)
+        p.updNr.Value = 2
+        alProssimo("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.Yes)
+        p.btnElim.PerformClick()
+        Assert.False(parete.bSalvato)
+        ' Nuovo asks to save the edit; Annulla keeps it
+        Dim modificata = parete
+        alProssimo("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.Cancel)
+        evento(F.frmMainDalvovex, "mnuItemNuovoOpa_Click")
+        Assert.Same(modificata, parete)
+        Assert.Equal(2, parete.materiali.Count)
+    End Sub
+
+    <Fact>
     Public Sub Lavoro3_SimulazioneGiornalieraEsporta()
         componi()
         Dim d = F.frmDina

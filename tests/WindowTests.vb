@@ -289,4 +289,26 @@ Public Class WindowTests
              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Lavoro8_RiapertoMetalloTieneIlTelaio()
+        suUI(Sub()
+                 ' metallo con taglio termico, mostrato nel Telaio e salvato; poi un telaio in PVC
+                 Dim fin = mista()
+                 fin.descr = "Metallo i13" : fin.telaio.indMat = 7 : fin.telaio.spess = 0.012 : fin.calcPsi(0)
+                 Dim t = F.frmTelai
+                 t.Show() : evento(t, "frmTelai_Activated")
+                 Using rispondi(DialogResult.OK) : evento(F.frmMainDalvovex, "salvaFin") : End Using
+                 mista() : evento(t, "frmTelai_Activated")
+                 Dim a = F.frmApriFin
+                 a.Show() : evento(a, "frmApriFin_Activated")
+                 evento(a, "grdPar_CellClick", a.grdFin.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Metallo i13").Index)
+                 a.btnApri.PerformClick()
+                 Dim g = modFin.finestra
+                 evento(t, "frmTelai_Activated")
+                 Assert.Equal(7, g.telaio.indMat)
+                 Assert.Equal(fin.telaio.U, g.telaio.U, 2)
+                 g.calcPsi(0) : Assert.Equal(fin.giuntoTrasp.psi, g.giuntoTrasp.psi)
+             End Sub)
+    End Sub
+
 End Class

@@ -8,13 +8,12 @@ Namespace Global.it.anit.base
         Public tipo As Integer
         Public bOpa As Integer
         Public descr As String = ""
-        Public U As Double
         Public telaio As New clsTelaio
         Public trasp As New clsTrasp
         Public pann As clsParete
         Public giuntoTrasp As New clsGiunto
         Public giuntoPann As New clsGiunto
-        Private mLw, mHw, mLg, mHg, mHg2, mArea As Double
+        Private mLw, mHw, mLg, mHg, mHg2, mArea, mU As Double
 
         Public Sub New(ByVal clima As clsClima)
             mClima = clima
@@ -108,11 +107,19 @@ Namespace Global.it.anit.base
             telaio.area = Math.Round(mArea - trasp.area - pann.area(0), 6)
         End Sub
 
+        ''' <summary>Uw, calcolata dai dati attuali a ogni lettura.</summary>
+        Public ReadOnly Property U As Double
+            Get
+                calcU()
+                Return mU
+            End Get
+        End Property
+
         ''' <summary>Uw = (Ag·Ug + Af·Uf + Ap·Up + lg·ψg + lp·ψp) / Aw.</summary>
         Public Sub calcU()
             calcArea()
-            If mArea <= 0 Then U = 0 : Exit Sub
-            U = (trasp.area * trasp.U + telaio.area * telaio.U + pann.area(0) * pann.U +
+            If mArea <= 0 Then mU = 0 : Exit Sub
+            mU = (trasp.area * trasp.U + telaio.area * telaio.U + pann.area(0) * pann.U +
                  giuntoTrasp.lungh * giuntoTrasp.psi + giuntoPann.lungh * giuntoPann.psi) / mArea
         End Sub
 

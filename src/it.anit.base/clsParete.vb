@@ -6,7 +6,7 @@ Namespace Global.it.anit.base
         Private mClima As clsClima
         Private mOrient As Integer = 1
         Private mBSupE As Integer = 4
-        Public materiali As New Collection(Of clsMateriale)
+        Public materiali As Collection(Of clsMateriale) = New clsStrati(Me)
         Public descr As String = ""
         Public alpha As Double
         Public bSalvato As Boolean
@@ -146,6 +146,24 @@ Namespace Global.it.anit.base
         Private Shared Function matrR(ByVal r As Double) As EvsaLin.MatrCompl
             matrR.Z11.Re = 1 : matrR.Z22.Re = 1 : matrR.Z12.Re = -r
         End Function
+
+        ''' <summary>Gli strati: uno aggiunto, inserito o tolto (sostituito: tolto e inserito) rende la struttura non salvata.</summary>
+        Private Class clsStrati
+            Inherits Collection(Of clsMateriale)
+            Private mParete As clsParete
+
+            Public Sub New(ByVal parete As clsParete)
+                mParete = parete
+            End Sub
+
+            Protected Overrides Sub InsertItem(ByVal i As Integer, ByVal m As clsMateriale)
+                MyBase.InsertItem(i, m) : mParete.bSalvato = False
+            End Sub
+
+            Protected Overrides Sub RemoveItem(ByVal i As Integer)
+                MyBase.RemoveItem(i) : mParete.bSalvato = False
+            End Sub
+        End Class
 
     End Class
 
