@@ -6,7 +6,7 @@ Public Class ClimaTests
 
     ' Chooses province and comune in frmClima as the user does; the main form opens anit.db.
     Private Shared Sub scegli(prov As String, comune As String)
-        Dim f = Global.EvsaLin.My.MyProject.Forms.frmMainDalvovex
+        Global.EvsaLin.My.MyProject.Forms.frmMainDalvovex.Show() ' the forms' MDI parent
         With Global.EvsaLin.My.MyProject.Forms.frmClima
             .cboProv.SelectedIndex = .cboProv.FindString(prov)
             .cboCom.SelectedIndex = .cboCom.FindStringExact(comune)
