@@ -79,10 +79,11 @@ Public Class frmApriFin
             Exit Sub
         End If
         pagineMat.Read()
-        risp = MsgBox("Eliminare la struttura " & pagineMat("descr").ToString & " ?", MsgBoxStyle.YesNo, "Elimina")
-        ' Every reader is closed before the next command runs on connUte, which allows only one
-        ' open reader at a time.
+        Dim descr As String = pagineMat("descr").ToString
+        ' The reader is closed before the message box: closing the box activates the form again,
+        ' and aggiornaFin then runs its own reader on connUte, which allows only one at a time.
         pagineMat.Close()
+        risp = MsgBox("Eliminare la struttura " & descr & " ?", MsgBoxStyle.YesNo, "Elimina")
         If risp = MsgBoxResult.No Then Exit Sub
         comm.CommandText = "DELETE FROM finestre WHERE ID = " & IDfin
         comm.ExecuteNonQuery()

@@ -92,8 +92,10 @@ Public Class frmApriPar
         ' Guards against a row that no longer exists in the table.
         If rs.HasRows = False Then rs.Close() : MsgBox("Selezionare l'elemento da eliminare") : Exit Sub
         rs.Read()
-        Dim ris As MsgBoxResult = MsgBox("Eliminare la struttura " & rs.Item("descr").ToString & " ?", MsgBoxStyle.YesNo, "Elimina")
+        Dim descr As String = rs.Item("descr").ToString
+        ' Closed before the message box, whose closing reloads the list through Activated.
         rs.Close()
+        Dim ris As MsgBoxResult = MsgBox("Eliminare la struttura " & descr & " ?", MsgBoxStyle.YesNo, "Elimina")
         If ris = MsgBoxResult.No Then Exit Sub
         ' The build-up and its layers share the same ID, so both tables are cleared.
         comando.CommandText = "DELETE FROM pareti WHERE ID = " & IDpar
@@ -107,8 +109,10 @@ Public Class frmApriPar
         Dim comando As New OleDb.OleDbCommand
         Dim pareteMat As OleDb.OleDbDataReader
         Dim mat As clsMateriale, nStrat As Integer
-        ' Any failing statement is skipped, and the affected fields keep their defaults.
+        ' Any failing statement is skipped; if one failed, the check on Err after the last reader
+        ' puts the previous element back instead of showing the build-up as saved.
         On Error Resume Next
+        Dim precedente As clsParete = parete
         comando.Connection = connUte
         comando.CommandText = "SELECT * FROM pareti WHERE ID = " & IDpar
         Dim pare As OleDb.OleDbDataReader = comando.ExecuteReader
@@ -170,6 +174,7 @@ Public Class frmApriPar
             parete.materiali.Add(mat)
         Loop
         pareteMat.Close()
+        If Err.Number <> 0 Then parete = precedente : MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Apri") : Exit Sub
         ' Called only after every layer has been added.
         frmParete.aggiornaDati()
         frmParete.Text = parete.descr

@@ -64,6 +64,7 @@ Public Class frmArch
         recSet = cmd.ExecuteReader
         If recSet.HasRows = False Then
             IDmat = 0
+            recSet.Close()
             Exit Sub
         End If
         recSet.Read()
@@ -99,8 +100,9 @@ Public Class frmArch
         End If
 
         txtMu.Text = Format(recSet("mu"), "0.0")
-        txtC.Text = Format(recSet("C"), "0.000")
+        ' The J/kg K box is cleared first: its handler sets C from it.
         txtCJ.Text = ""
+        txtC.Text = Format(recSet("C"), "0.000")
         ' These columns exist only after btnSalva has added them. Under On Error Resume Next, a
         ' failing read skips its assignment and the handler carries on.
         With mat.convLambda

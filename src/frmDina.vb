@@ -196,11 +196,13 @@ Public Class frmDina
         Next
 
         g.Flush()
+        If picTemp.Image IsNot Nothing Then picTemp.Image.Dispose()
         picTemp.Image = bmp
         g.Flush()
         g.Dispose()
 
         pen1.Dispose()
+        pen2.Dispose() : pen3.Dispose() : pen4.Dispose() : pen5.Dispose() : pen6.Dispose() : pen7.Dispose() : myBrush.Dispose()
         FontStampa.Dispose()
     End Sub
     Public Sub grafBordiTemp()
@@ -296,11 +298,13 @@ Public Class frmDina
         Next
 
         g.Flush()
+        If picTemp.Image IsNot Nothing Then picTemp.Image.Dispose()
         picTemp.Image = bmp
         g.Flush()
         g.Dispose()
 
         pen1.Dispose()
+        pen2.Dispose() : pen3.Dispose() : pen4.Dispose() : pen6.Dispose() : pen7.Dispose() : myBrush.Dispose()
         FontStampa.Dispose()
     End Sub
     Public Sub grafStrati()

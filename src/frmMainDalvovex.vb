@@ -168,15 +168,15 @@ Public Class frmMainDalvovex
         If parete.descr = "" Then Exit Sub
 
         cmd.Connection = connUte
-        cmd.CommandText = "SELECT * FROM pareti WHERE descr LIKE ?"
+        cmd.CommandText = "SELECT * FROM pareti WHERE descr = ?"
         cmd.Parameters.AddWithValue("@descr", Trim(parete.descr))
 
         dr = cmd.ExecuteReader
         ' The parameter is cleared right after the reader opens, so that later statements on the
         ' same command start with no parameters.
         cmd.Parameters.Clear()
-        ' The description is matched with LIKE. When several rows match, only the first one read
-        ' is overwritten.
+        ' The description is matched whole. When several rows match, only the first one read is
+        ' overwritten.
         If dr.HasRows Then        'parete già presente: sovrascrive
             ris = MessageBox.Show("Elemento già presente, sovrascrivere?", "Salva", System.Windows.Forms.MessageBoxButtons.YesNo)
             If ris = DialogResult.No Then
@@ -238,6 +238,8 @@ Public Class frmMainDalvovex
 
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
+                ' Only a table without the IDmat column gets it added; any other error stops the save.
+                If Not ex.Message Like "*IDmat*" Then MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Salva") : Exit Sub
                 cmd.Parameters.Clear()
                 cmd.CommandText = "ALTER TABLE paretiMat ADD IDmat Integer"
                 cmd.ExecuteNonQuery()
@@ -252,8 +254,12 @@ Public Class frmMainDalvovex
             End Try
             cmd.Parameters.Clear()
             ' A mu of -1 also writes the material's extra data through salvaMuVar, keyed on the
-            ' material ID.
-            If m.mu = -1 Then salvaMuVar(m, m.ID, connUte)
+            ' material ID. An error there stops the save, which then stays unsaved.
+            Try
+                If m.mu = -1 Then salvaMuVar(m, m.ID, connUte)
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Salva") : Exit Sub
+            End Try
 
             n1 = n1 + 1
         Next
@@ -389,7 +395,7 @@ Public Class frmMainDalvovex
         Dim ris As System.Windows.Forms.DialogResult
 
         cmd.Connection = connUte
-        cmd.CommandText = "SELECT * FROM finestre WHERE descr LIKE ?"
+        cmd.CommandText = "SELECT * FROM finestre WHERE descr = ?"
         cmd.Parameters.AddWithValue("@descr", Trim(finestra.descr))
 
         dr = cmd.ExecuteReader

@@ -282,9 +282,10 @@ Public Class frmPannello
 
         ' The old image is cleared before the empty check, so a panel with no layers shows a blank
         ' box.
+        If picGraf.Image IsNot Nothing Then picGraf.Image.Dispose()
         picGraf.Image = Nothing
         With pann.materiali
-            If .Count = 0 Then Exit Sub
+            If .Count = 0 Then grf.Dispose() : bmp.Dispose() : font1.Dispose() : Exit Sub
 
             grf.FillRectangle(Brushes.White, 0, 0, 200, 200)
             grf.DrawRectangle(System.Drawing.Pens.Black, 10, 10, 170, 170)
@@ -341,6 +342,7 @@ Public Class frmPannello
 
         grf.Dispose()
         bmp.Dispose()
+        font1.Dispose()
     End Sub
 
     Private Sub rbtOr_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -429,10 +431,10 @@ Public Class frmPannello
         pann.U = Val(VirgPunto(txtU.Text))
     End Sub
     Private Sub txtU_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtU.TextChanged
-        ' The resistance shown is 1/U, left blank when U is not positive to avoid dividing by
-        ' zero.
-        If pann.U > 0 Then
-            lblRes.Text = Format(1 / pann.U, "0.00")
+        ' The resistance shown is 1/U of the text, which KeyUp stores in pann only afterwards; it is
+        ' left blank when U is not positive to avoid dividing by zero.
+        If Val(VirgPunto(txtU.Text)) > 0 Then
+            lblRes.Text = Format(1 / Val(VirgPunto(txtU.Text)), "0.00")
         Else
             lblRes.Text = ""
         End If

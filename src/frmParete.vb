@@ -125,7 +125,7 @@ Public Class frmParete
         End If
 
         ' From here on a runtime error does not stop the handler; execution resumes at the next
-        ' statement.
+        ' statement. The checks on Err below keep a failed lookup or position from adding a layer.
         On Error Resume Next
 
         If cat = "INA" Then
@@ -213,6 +213,8 @@ Public Class frmParete
             mat.lambda = rstMat("lambda")
         End If
         rstMat.Close()
+        ' A material no longer in the archive, or a field that cannot be read, adds nothing.
+        If Err.Number <> 0 Then MsgBox(Err.Description) : Exit Sub
 
         ' A mu of -1 marks vapour resistance that varies with humidity. Its sd values are read
         ' from sdvar on the same connection the material came from.
@@ -224,6 +226,7 @@ Public Class frmParete
         ' the last layer, Count has dropped below pos and Add puts the new layer back at the end.
         If rbtSost.Checked Then
             parete.materiali.RemoveAt(pos - 1)
+            If Err.Number <> 0 Then MsgBox("Selezionare lo strato da sostituire") : Exit Sub
         End If
         ' pos defaults to Count + 1, set in aggiornaDati, so by default the layer is appended.
         If pos > parete.materiali.Count Then
@@ -385,10 +388,12 @@ Public Class frmParete
         Dim c As Color
         Dim g As Graphics = Graphics.FromImage(b)
         Dim Font As New System.Drawing.Font("MS Sans Serif", 10)
+        If picGraf.Image IsNot Nothing Then picGraf.Image.Dispose()
         picGraf.Image = Nothing
         Dim posx, spessx, posy, lungx As Single
         Dim mat As Collection(Of clsMateriale) = parete.materiali
         If mat.Count = 0 Then
+            g.Dispose() : b.Dispose() : Font.Dispose()
             Exit Sub
         End If
 
@@ -452,6 +457,7 @@ Public Class frmParete
         picGraf.Image = b.Clone
         g.Dispose()
         b.Dispose()
+        Font.Dispose()
     End Sub
 
     Private Sub rbtOr_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtOrSoff.CheckedChanged, rbtOrPar.CheckedChanged, rbtOrPav.CheckedChanged
@@ -586,13 +592,14 @@ Public Class frmParete
         btnSu.Image = My.Resources.frecciaSuN
         btnGiu.Enabled = False
         btnGiu.Image = My.Resources.frecciaGiuN
-        If IDstrato > 1 Then
+        ' Only a layer moves: the internal surface row, Count + 1, has no layer to move up.
+        If IDstrato > 1 And IDstrato <= parete.materiali.Count Then
             btnSu.Enabled = True
             btnSu.Image = My.Resources.frecciaSu
         End If
         If IDstrato < parete.materiali.Count Then
             btnGiu.Enabled = True
-            btnGiu.Image = My.Resources.frecciaGiuN
+            btnGiu.Image = My.Resources.frecciaGiu
         End If
     End Sub
 

@@ -92,6 +92,7 @@ Public Class frmPress
 
         ' The width is 50 px per layer plus a 50 px margin on each side, so three layers give 250
         ' px.
+        If picLegendaStrati IsNot Nothing Then picLegendaStrati.Dispose()
         picLegendaStrati = New Bitmap(50 * (VAP.parete.materiali.Count + 2), 60)
         grf = Graphics.FromImage(picLegendaStrati)
 
@@ -128,6 +129,7 @@ Public Class frmPress
         grf.DrawString("Sup.Est.", Font, System.Drawing.Brushes.Black, 50, 42, myFormat)
         grf.DrawString("Sup.Int.", Font, System.Drawing.Brushes.Black, 50 + VAP.parete.materiali.Count * 50, 42, myFormat)
         grf.DrawLine(Pen, 50 + VAP.parete.materiali.Count * 50, 10, 50 + VAP.parete.materiali.Count * 50, 40)
+        grf.Dispose() : Pen.Dispose() : brush.Dispose() : myFormat.Dispose()
 
         'inizializza la tabella
         With Me.grdPress

@@ -1968,9 +1968,11 @@ Public Class frmRtfRep
 
         Dim print As New MigraDoc.Rendering.Printing.MigraDocPrintDocument
         Dim dlg As New PrintDialog
-        dlg.ShowDialog()
-        print.PrinterSettings = dlg.PrinterSettings
         ' Choosing Selection in the dialog prints only the page currently shown in the preview.
+        dlg.AllowSelection = True
+        ' Annulla prints nothing.
+        If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
+        print.PrinterSettings = dlg.PrinterSettings
         If dlg.PrinterSettings.PrintRange = System.Drawing.Printing.PrintRange.Selection Then
             print.SelectedPage = view.Page
         End If

@@ -88,8 +88,12 @@ Public Class frmTelai
         Dim oRb As RadioButton
         oRb = CType(sender, RadioButton)
         If oRb.Checked Then
-            ' Zero means no subtype chosen yet. The subtype handlers set it again from their Tag.
+            ' Zero means no subtype chosen yet. The subtype handlers set it again from their Tag, so
+            ' no subtype stays checked from before: choosing it again must raise its handler.
             finestra.telaio.indMat = 0
+            rbtPla1.Checked = False : rbtPla2.Checked = False : rbtPla3.Checked = False
+            rbtLegnoDuro.Checked = False : rbtLegnoTen.Checked = False
+            rbtMetCon.Checked = False : rbtMetSenza.Checked = False
             Select Case CType(oRb.Tag, Integer)
                 Case 1
                     'plastica
@@ -228,15 +232,14 @@ Public Class frmTelai
                 End If
         End Select
 
-        ' Clearing here also removes any message set above for txtAfe or txtAfde, though bErr
-        ' stays True.
         If finestra.telaio.Afe > finestra.telaio.Afde Then
             errArea.SetError(txtAfde, "L'area proiettata non può essere maggiore dell'area sviluppata")
             errArea.SetError(txtAfe, "L'area proiettata non può essere maggiore dell'area sviluppata")
             bErr = True
         Else
-            errArea.SetError(txtAfde, "")
-            errArea.SetError(txtAfe, "")
+            ' Each box keeps the message of its own check above.
+            If finestra.telaio.Afde > 0 Then errArea.SetError(txtAfde, "")
+            If finestra.telaio.Afe <= (finestra.telaio.area + 0.011) Then errArea.SetError(txtAfe, "")
         End If
 
         If finestra.telaio.Afi > finestra.telaio.Afdi Then
@@ -244,12 +247,11 @@ Public Class frmTelai
             errArea.SetError(txtAfi, "L'area proiettata non può essere maggiore dell'area sviluppata")
             bErr = True
         Else
-            errArea.SetError(txtAfdi, "")
-            errArea.SetError(txtAfi, "")
+            If finestra.telaio.Afdi > 0 Then errArea.SetError(txtAfdi, "")
+            If finestra.telaio.Afi <= (finestra.telaio.area + 0.011) Then errArea.SetError(txtAfi, "")
         End If
 
-        ' An empty txtUf also sets U to 0 through txtUf_TextChanged, so any area error zeroes the
-        ' frame transmittance.
+        ' An area error empties txtUf but keeps U: txtUf_TextChanged ignores an empty box.
         If bErr Then
             txtUf.Text = ""
         Else
@@ -313,8 +315,9 @@ Public Class frmTelai
             errArea.SetError(txtAfe, "L'area proiettata non può essere maggiore dell'area sviluppata")
             bErr = True
         Else
-            errArea.SetError(txtAfde, "")
-            errArea.SetError(txtAfe, "")
+            ' Each box keeps the message of its own check above.
+            If finestra.telaio.Afde > 0 Then errArea.SetError(txtAfde, "")
+            If finestra.telaio.Afe <= (finestra.telaio.area + 0.011) Then errArea.SetError(txtAfe, "")
         End If
 
         If finestra.telaio.Afi > finestra.telaio.Afdi Then
@@ -322,8 +325,8 @@ Public Class frmTelai
             errArea.SetError(txtAfi, "L'area proiettata non può essere maggiore dell'area sviluppata")
             bErr = True
         Else
-            errArea.SetError(txtAfdi, "")
-            errArea.SetError(txtAfi, "")
+            If finestra.telaio.Afdi > 0 Then errArea.SetError(txtAfdi, "")
+            If finestra.telaio.Afi <= (finestra.telaio.area + 0.011) Then errArea.SetError(txtAfi, "")
         End If
 
         If bErr Then
@@ -339,9 +342,9 @@ Public Class frmTelai
     End Sub
 
     Private Sub txtUf_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtUf.TextChanged
-        ' Every write to txtUf, including clearing it, lands here. A blank or non-numeric box sets
-        ' U to 0, and a formatted value rounds U to two decimals, e.g. 1.234 becomes 1.23.
-        finestra.telaio.U = Val(VirgPunto(txtUf.Text))
+        ' Every write to txtUf lands here but clearing it, which an area error does and which
+        ' leaves U as it was. A formatted value rounds U to two decimals, e.g. 1.234 becomes 1.23.
+        If txtUf.Text <> "" Then finestra.telaio.U = Val(VirgPunto(txtUf.Text))
     End Sub
 
 End Class

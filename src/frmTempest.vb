@@ -127,7 +127,10 @@ Public Class frmTempest
 
         ' If every outer surface temperature is below zero, the scale stays 0 and the chart is
         ' left as it was.
-        If theta_max = 0 Then Exit Sub
+        If theta_max = 0 Then
+            g.Dispose() : bmComp.Dispose() : bfill.Dispose() : hpen.Dispose() : hPenRed.Dispose() : hPenGreen.Dispose()
+            Exit Sub
+        End If
 
         ' Pixels per degree inside the 30 px margins, e.g. (300 - 60) / 40 = 6 px per °C.
         dyCon = (picTemp.ClientSize.Height - 2 * dxGrd) / theta_max
@@ -141,6 +144,7 @@ Public Class frmTempest
             fnt = New Font("MS Sans Serif", 8.25, FontStyle.Regular)
             ' Four labels at fifths of the scale, e.g. 8, 16, 24 and 32 °C for a scale of 40.
             g.DrawString(((i * theta_max / 5) & "°C"), fnt, Brushes.Black, 0, picTemp.ClientSize.Height - dxGrd - dy * i - 4)
+            fnt.Dispose()
         Next
 
         dx = (picTemp.ClientSize.Width - 2 * dxGrd) / 6
@@ -148,6 +152,7 @@ Public Class frmTempest
             g.DrawLine(Pens.Blue, dxGrd + i * dx, dxGrd, dxGrd + i * dx, picTemp.ClientSize.Height - dxGrd)
             fnt = New Font("MS Sans Serif", 8.25, FontStyle.Regular)
             g.DrawString(((i * 4) & "h"), fnt, Brushes.Black, dxGrd + i * dx - 10, picTemp.ClientSize.Height - 25)
+            fnt.Dispose()
         Next
 
         g.DrawRectangle(Pens.Black, dxGrd, dxGrd, picTemp.ClientSize.Width - 2 * dxGrd, picTemp.ClientSize.Height - 2 * dxGrd)
@@ -192,12 +197,14 @@ Public Class frmTempest
 
         g.Flush()
 
+        If picTemp.Image IsNot Nothing Then picTemp.Image.Dispose()
         picTemp.Image = bmComp
 
         g.Flush()
         g.Dispose()
         hpen.Dispose()
         fnt.Dispose()
+        hPenRed.Dispose() : hPenGreen.Dispose() : bfill.Dispose()
 
     End Sub
 

@@ -61,7 +61,8 @@ Public Class frmTipoSerr
     Private Sub cboMat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboMat.SelectedIndexChanged
         'seleziona il materiale
         If bLoading Then Exit Sub
-        If cboMat.SelectedIndex < 0 Then Exit Sub
+        ' No material chosen, e.g. the mixed one removed by a type below 5: Avanti waits for one.
+        If cboMat.SelectedIndex < 0 Then btnAvanti.Enabled = False : Exit Sub
 
         ' The bOpa codes do not follow the list order: transparent 0, mixed 1, opaque 2.
         Select Case cboMat.SelectedIndex

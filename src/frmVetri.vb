@@ -180,8 +180,8 @@ Public Class frmVetri
             Exit Sub
         End If
         comm.Connection = connUte
-        ' LIKE with no wildcard in the text compares against the whole description.
-        comm.CommandText = "SELECT * FROM vetri WHERE descr LIKE ?"
+        ' The whole description is compared; an underscore or percent sign in it is plain text.
+        comm.CommandText = "SELECT * FROM vetri WHERE descr = ?"
         comm.Parameters.AddWithValue("@descr", Trim(txtDescrVetro.Text))
         reader = comm.ExecuteReader()
         ' OleDb binds '?' placeholders by position, not name, so the list is emptied before the
@@ -244,6 +244,7 @@ Public Class frmVetri
         txtEps.Text = reader("eps").ToString
         txtTau.Text = reader("tau").ToString
         txtRho.Text = reader("rho").ToString
+        reader.Close()
         btnElimVetro.Enabled = True
     End Sub
 
@@ -283,7 +284,8 @@ Public Class frmVetri
         If indInterc < 1 Then
             MsgBox("Selezionare l'intercapedine")
         Else
-            If trasp.intGas(indInterc).R > 0 And trasp.intGas(indInterc).spess > 0 Then
+            ' The typed text is read here: KeyUp stores it in R only after this handler.
+            If Val(VirgPunto(txtResInterc.Text)) > 0 And trasp.intGas(indInterc).spess > 0 Then
                 btnAggInterc.Enabled = True
             Else
                 btnAggInterc.Enabled = False
@@ -292,7 +294,7 @@ Public Class frmVetri
     End Sub
 
     Private Sub cmdAggiungi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAggiungi.Click
-        If indVetro = -1 Then
+        If indVetro < 1 Then
             MsgBox("Selezionare le riga della tabella in cui inserire il vetro")
             Exit Sub
         ElseIf Val(VirgPunto(txtSpessVetro.Text)) = 0 Then

@@ -56,6 +56,7 @@ Module modConst
             Case "SOL" : Return "008000" '           'solaio o pietra
             Case "VAR" : Return "C000C0" '             'materiali vari
             Case "UTE" : Return "FFFFFF" '           'utente
+            Case "PCM" : Return "A60037" '           'PCM
         End Select
         Return htmlcol
 

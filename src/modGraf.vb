@@ -101,6 +101,7 @@ Module modGraf
         grafFin.DrawString("Spessore [cm]", font_testo, Brushes.Black, yg, y1, StringFormat.GenericDefault)
         grafFin.DrawString("Spessore [cm]", font_testo, Brushes.Black, xpress, y1, StringFormat.GenericDefault)
         'titoli cartelle
+        font_testo.Dispose()
         font_testo = New Font("MS Sans Serif", lp, FontStyle.Bold)
         grafFin.DrawString("Pressione di saturazione [Pa]", font_testo, Brushes.Green, xpress, 0, StringFormat.GenericDefault)
 
@@ -108,6 +109,7 @@ Module modGraf
         grafFin.DrawString("Temperatura [°C]", font_testo, Brushes.Black, yg, yLeg - font_testo.Height - 5, StringFormat.GenericDefault)
         grafFin.DrawString("Pressione nell'interfaccia [Pa]", font_testo, Brushes.Black, xpress, font_testo.Height, StringFormat.GenericDefault)
         grafFin.DrawString("Umidità relativa [%]", font_testo, Brushes.Red, xpress, 2 * font_testo.Height, StringFormat.GenericDefault)
+        font_testo.Dispose()
         font_testo = New Font("MS Sans Serif", lp, FontStyle.Regular)
         If Index > 0 Then
             'calcola valori Tmax e Umax
@@ -135,6 +137,7 @@ Module modGraf
             Next
 
             'traccia linee di temperatura
+            penStil.Dispose()
             penStil = New Pen(Color.Black, 3)
             punto = vap.interfacce(0)
             'calcola coord spessore di partenza
@@ -196,7 +199,9 @@ Module modGraf
 
         grafFin.Flush()
         If pic IsNot Nothing Then
-            ' bmFin is not disposed, because the picture box keeps displaying it.
+            ' bmFin is not disposed, because the picture box keeps displaying it; the image it
+            ' replaces is.
+            If pic.Image IsNot Nothing Then pic.Image.Dispose()
             pic.Image = bmFin
         End If
 
@@ -208,6 +213,8 @@ Module modGraf
         grafFin.Dispose()  'libera risorse grafico
         penStil.Dispose()
         font_testo.Dispose()
+        bmStil.Dispose() : stringFormatTesto.Dispose()
+        If pic Is Nothing Then bmFin.Dispose()
 
     End Sub
 
@@ -252,6 +259,7 @@ Module modGraf
         grafFin.Flush()
         pic.Image = bmFin
         grafFin.Dispose()
+        font_testo.Dispose()
 
     End Sub
 
@@ -365,6 +373,7 @@ Module modGraf
                     ' Ma is read from index 1 to 12, one value per month column.
                     y = CInt(y1 + ly - punto.Ma(1) * ly / Mmax)
                     penStil.Color = Color.FromArgb(vR * 255, vV * 255, vB * 255)
+                    bmStil.Dispose()
                     bmStil = New SolidBrush(penStil.Color)
                     ' Numbering matches grafInterf: the first and last entries are the outer and
                     ' inner surfaces, and the rest are numbered i − 1.
@@ -390,6 +399,7 @@ Module modGraf
 
         grafFin.Flush()
         If pic IsNot Nothing Then
+            If pic.Image IsNot Nothing Then pic.Image.Dispose()
             pic.Image = bmFin
         End If
 
@@ -401,6 +411,8 @@ Module modGraf
         grafFin.Dispose()  'libera risorse grafico
         penStil.Dispose()
         font_testo.Dispose()
+        bmStil.Dispose() : stringFormatTesto.Dispose()
+        If pic Is Nothing Then bmFin.Dispose()
 
     End Sub
 

@@ -28,7 +28,7 @@ Module modIO
     ''' <summary>
     ''' Replaces all rows of material ID by deleting them and then inserting one row per ur/sd pair.
     ''' If the delete fails with an error naming sdvar, the table is created and the delete is
-    ''' retried with the same ID parameter.
+    ''' retried with the same ID parameter; any other error goes to the caller.
     ''' </summary>
     Public Sub salvaMuVar(ByRef mat As clsMateriale, ByVal ID As Integer, ByRef cnn As OleDbConnection)
         Dim cmd As New OleDbCommand("", cnn)
@@ -41,11 +41,15 @@ Module modIO
                 creaTabSdVar(cnn)
                 cmd.CommandText = "DELETE FROM sdvar WHERE IDmat=?"
                 cmd.ExecuteNonQuery()
+            Else
+                Throw
             End If
         End Try
+        ' A material read without ur/sd pairs (ur left Nothing) has none to insert.
+        If mat.ur Is Nothing Then Exit Sub
         Try
             ' mat.sd must have at least as many entries as mat.ur. An insert failure ends the loop
-            ' silently, and rows already inserted stay.
+            ' and goes to the caller; rows already inserted stay.
             For i As Integer = 0 To mat.ur.Length - 1
                 cmd.CommandText = "INSERT INTO sdvar (IDmat,ur,sd) VALUES (?,?,?)"
                 cmd.Parameters.Clear()
@@ -55,7 +59,7 @@ Module modIO
                 cmd.ExecuteNonQuery()
             Next
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 

@@ -142,6 +142,8 @@ Public Class ReportTests
         Dim prima = If(IO.Directory.Exists(cartella), IO.Directory.GetFiles(cartella), {})
         Dim rep = RelazioneParete()
         Dim n = rep.view.Renderer.FormattedDocument.PageCount
+        alProssimo("DialogForm", Sub(d) d.DialogResult = DialogResult.Cancel)
+        rep.btnPrint.PerformClick() ' Annulla: nothing printed
         alProssimo("DialogForm", Sub(d) d.DialogResult = DialogResult.OK)
         rep.btnPrint.PerformClick()
         Dim pagine = 0, fine = Now.AddSeconds(90)
@@ -154,6 +156,8 @@ Public Class ReportTests
             End Try
         Loop
         Assert.Equal(n, pagine)
+        Threading.Thread.Sleep(3000) ' a job sent by Annulla would have come first
+        Assert.Single(IO.Directory.GetFiles(cartella).Except(prima))
         rep.Close()
     End Sub
 

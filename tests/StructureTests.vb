@@ -40,6 +40,29 @@ Public Class StructureTests
         Assert.Equal({"0.250", "260.06", "260.06", "0.77", "1.294"}, p.grdRis.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value))
         Assert.Equal("0.183", p.grdStrati.Rows(2).Cells(8).Value)
         Assert.Equal({"0.751", "0.581", "6h 20'", "46.46", "93.46"}, p.grdDin.Rows.Cast(Of DataGridViewRow).Skip(1).Take(5).Select(Function(r) r.Cells(0).Value))
+        ' the internal surface row is no layer to move up
+        evento(p, "grdStrati_RowEnter", 4)
+        Assert.False(p.btnSu.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Lavoro1_MaterialeTolto_NessunoStrato()
+        Dim p = componi()
+        Dim cmd As Object = GetType(frmParete).Assembly.CreateInstance("System.Data.OleDb.OleDbCommand")
+        cmd.Connection = connUte
+        cmd.CommandText = "INSERT INTO materiali (ind, cat, nome, spessore, rho, lambda, C, mu) VALUES (?, ?, ?, ?, ?, ?, ?, ?)"
+        For Each v In New Object() {1, "ISO", "Canapa i18", 0.05, 30, 0.04, 0.4, 2}
+            cmd.Parameters.AddWithValue("@v", v)
+        Next
+        cmd.ExecuteNonQuery()
+        p.chkUte.Checked = True : p.cboCat.SelectedIndex = p.cboCat.FindString("ISO")
+        evento(p, "grdMat_CellClick", 0)
+        ' taken out of the archive after it was chosen in the list
+        cmd.CommandText = "DELETE FROM materiali" : cmd.Parameters.Clear() : cmd.ExecuteNonQuery()
+        alProssimo("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.OK)
+        p.btnAgg.PerformClick()
+        Assert.Equal(3, parete.materiali.Count)
+        p.chkUte.Checked = False
     End Sub
 
     <Fact>
@@ -60,6 +83,14 @@ Public Class StructureTests
         Assert.Equal({"Interna i4", "1"}, {parete.descr, parete.bSupE.ToString})
         Assert.Equal(U, parete.U, 9)
         Assert.Equal(3, parete.materiali.Count)
+        ' a stored layer that cannot be read: the element open stays
+        Dim cmd As Object = GetType(frmParete).Assembly.CreateInstance("System.Data.OleDb.OleDbCommand")
+        cmd.Connection = connUte
+        cmd.CommandText = "UPDATE paretiMat SET bUte = NULL" : cmd.ExecuteNonQuery()
+        Dim aperta = parete
+        alProssimo("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.OK)
+        evento(a, "btnApri_Click")
+        Assert.Same(aperta, parete)
         alProssimo("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.Yes)
         evento(a, "btnElim_Click")
         Assert.Equal(0, a.grdPar.Rows.Count)

@@ -147,7 +147,10 @@ Public Class WindowTests
                  modFin.finestra = New clsFinestra(clima)
                  Dim t As New frmTipoSerr
                  t.Show() : evento(t, "frmTipoSerr_Activated")
-                 t.rbtFin2.Checked = True : t.cboMat.SelectedIndex = 0
+                 ' misto trasparente/opaco, che un tipo sotto il 5 non offre
+                 t.rbtFin6.Checked = True : t.cboMat.SelectedIndex = 2
+                 t.rbtFin2.Checked = True : Assert.False(t.btnAvanti.Enabled)
+                 t.cboMat.SelectedIndex = 0
                  t.btnAvanti.PerformClick()
                  With F.frmGeom
                      .txtLw.Text = "1,2" : .txtHw.Text = "1.4" : .txtLg.Text = "0.45" : .txtHg1.Text = "1.15"
@@ -156,6 +159,9 @@ Public Class WindowTests
                      .txtLg.Text = "0.7"
                      Assert.Equal(Color.Red, .txtLg.BackColor)
                      Assert.False(F.frmMainDalvovex.btnTelaio.Enabled)
+                     ' tipo libero: il giunto digitato
+                     modFin.finestra.tipo = 9 : .aggiorna() : scrivi(.txtLunghG, "5.5")
+                     Assert.Equal(5.5, modFin.finestra.giuntoTrasp.lungh)
                  End With
              End Sub)
     End Sub
@@ -163,18 +169,26 @@ Public Class WindowTests
     <Fact>
     Public Sub Lavoro2_Telaio()
         suUI(Sub()
-                 mista()
+                 Dim fin = mista()
                  With F.frmTelai
                      .Show() : evento(F.frmTelai, "frmTelai_Activated")
                      .rbtMatPla.Checked = True : .rbtPla2.Checked = True
                      Assert.Equal("2.2", .txtUf.Text)
                      .rbtMatMet.Checked = True : .rbtMetSenza.Checked = True
+                     ' altro materiale e ritorno: il sottotipo si sceglie di nuovo
+                     .rbtMatPla.Checked = True : .rbtMatMet.Checked = True
+                     Assert.Equal(.rbtMetSenza.Checked, fin.telaio.indMat = 6)
+                     .rbtMetSenza.Checked = True
                      scrivi(.txtAfe, "0.9") : scrivi(.txtAfde, "0.8")
                      Assert.NotEqual("", .errArea.GetError(.txtAfe)) : Assert.Equal("", .txtUf.Text)
-                     scrivi(.txtAfde, "1.8") : scrivi(.txtAfe, "0.5") : Assert.NotEqual("", .txtUf.Text)
+                     scrivi(.txtAfde, "1.8") : scrivi(.txtAfe, "1.5") : Assert.NotEqual("", .errArea.GetError(.txtAfe))
+                     scrivi(.txtAfe, "0.5") : Assert.NotEqual("", .txtUf.Text)
                      scrivi(.txtAfdi, "0") : Assert.Equal("", .txtUf.Text)
                      scrivi(.txtAfi, "0.9") : scrivi(.txtAfdi, "0.9")
                      Assert.Equal(Format(1 / (0.13 + 1 / 5.9 - 0.17 + 0.04 * 0.5 / 1.8), "0.00"), .txtUf.Text)
+                     ' un Uf digitato resta dopo un'area vuota per un momento
+                     .txtUf.Text = "1.5" : scrivi(.txtAfdi, "") : scrivi(.txtAfdi, "0.9")
+                     Assert.Equal("1.50", .txtUf.Text)
                  End With
              End Sub)
     End Sub
@@ -189,9 +203,14 @@ Public Class WindowTests
                  v.txtDescrVetro.Text = "Basso emissivo i8" : v.txtSpessVetro.Text = "4" : v.txtLambda.Text = "1"
                  v.txtEps.Text = "0.05" : v.txtTau.Text = "0.83" : v.txtRho.Text = "0.075"
                  v.cmdSalvaVetro.PerformClick() : v.cmdAggiungi.PerformClick()
+                 ' "_" nel nome è un carattere come gli altri: un vetro nuovo, nessuno sovrascritto
+                 v.txtDescrVetro.Text = "Basso_emissivo i8"
+                 Using rispondi(DialogResult.Yes) : v.cmdSalvaVetro.PerformClick() : End Using
+                 Assert.Equal(2, v.grdVetri.Rows.Cast(Of DataGridViewRow).Count(Function(x) CStr(x.Cells(0).Value).StartsWith("Basso")))
                  Dim r = v.grdVetri.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Basso emissivo i8").Index
                  evento(v, "grdSerr_CellClick", 1) : v.txtEps.Text = "0.837" : v.cmdAggiungi.PerformClick()
                  evento(v, "grdSerr_CellClick", 2) : v.txtSpessInterc.Text = "16"
+                 v.rbtInsRes.Checked = True : scrivi(v.txtResInterc, "0.2") : Assert.True(v.btnAggInterc.Enabled)
                  v.rbtCalcRes.Checked = True : v.rbtGasArgon.Checked = True : v.btnAggInterc.PerformClick()
                  Assert.Equal(Format(doppioArgon(0.05).U, "0.000"), v.txtUw.Text)
                  Assert.Equal("Argon", v.grdSerr.Rows(2).HeaderCell.Value)
@@ -236,7 +255,7 @@ Public Class WindowTests
                  Assert.Equal("Alluminio (leghe)", fin.pann.materiali.Single().descr)
                  Assert.Equal(3, p.grdStrati.Rows.Count)
                  Assert.Equal(Format(1 / (0.17 + 0.001 / 160), "0.000"), p.txtU.Text)
-                 scrivi(p.txtU, "0.8") : Assert.Equal(0.8, fin.pann.U)
+                 scrivi(p.txtU, "0.8") : Assert.Equal(0.8, fin.pann.U) : Assert.Equal("1.25", p.lblRes.Text)
                  Assert.NotNull(p.picGraf.Image)
              End Sub)
     End Sub
