@@ -235,8 +235,8 @@ Public Class frmParete
             parete.materiali.Insert(pos - 1, mat)
         End If
         ' A reflective membrane from the main archive brings its own unventilated 35 mm air layer,
-        ' inserted at index pos, right after the new layer. Like is case-sensitive unless Option
-        ' Compare Text is in effect.
+        ' inserted right after the new layer: at index pos, or at the end when the membrane was
+        ' appended. Like is case-sensitive unless Option Compare Text is in effect.
         If mat.cat = "IMP" And mat.bUte = 0 And mat.descr Like "*REFLEX*" Then
             mat = New clsMateriale
             With mat
@@ -250,7 +250,7 @@ Public Class frmParete
                 .epsEst = 0.9
                 .epsInt = 0.1
             End With
-            parete.materiali.Insert(pos, mat)
+            parete.materiali.Insert(Math.Min(pos, parete.materiali.Count), mat)
         End If
         aggiornaDati()
     End Sub

@@ -43,6 +43,11 @@ Public Class StructureTests
         ' the internal surface row is no layer to move up
         evento(p, "grdStrati_RowEnter", 4)
         Assert.False(p.btnSu.Enabled)
+        ' a reflective membrane typed past the end brings its air layer along
+        p.cboCat.SelectedIndex = p.cboCat.FindString("IMP")
+        evento(p, "grdMat_CellClick", p.grdMat.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString.Contains("REFLEX")).Index)
+        p.updNr.Value = 9 : p.btnAgg.PerformClick()
+        Assert.Equal({"IMP", "INA"}, parete.materiali.Skip(3).Select(Function(m) m.cat))
     End Sub
 
     <Fact>
