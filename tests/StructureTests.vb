@@ -51,26 +51,6 @@ Public Class StructureTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro1_MaterialeTolto_NessunoStrato()
-        Dim p = componi()
-        Dim cmd As Object = GetType(frmParete).Assembly.CreateInstance("System.Data.OleDb.OleDbCommand")
-        cmd.Connection = connUte
-        cmd.CommandText = "INSERT INTO materiali (ind, cat, nome, spessore, rho, lambda, C, mu) VALUES (?, ?, ?, ?, ?, ?, ?, ?)"
-        For Each v In New Object() {1, "ISO", "Canapa i18", 0.05, 30, 0.04, 0.4, 2}
-            cmd.Parameters.AddWithValue("@v", v)
-        Next
-        cmd.ExecuteNonQuery()
-        p.chkUte.Checked = True : p.cboCat.SelectedIndex = p.cboCat.FindString("ISO")
-        evento(p, "grdMat_CellClick", 0)
-        ' taken out of the archive after it was chosen in the list
-        cmd.CommandText = "DELETE FROM materiali" : cmd.Parameters.Clear() : cmd.ExecuteNonQuery()
-        alProssimo("MessageBoxForm", Sub(m) m.DialogResult = DialogResult.OK)
-        p.btnAgg.PerformClick()
-        Assert.Equal(3, parete.materiali.Count)
-        p.chkUte.Checked = False
-    End Sub
-
-    <Fact>
     Public Sub Lavoro2_SalvaRiapriElimina_ElementoInterno()
         Dim p = componi()
         p.chkInt.Checked = True

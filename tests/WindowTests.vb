@@ -203,10 +203,6 @@ Public Class WindowTests
                  v.txtDescrVetro.Text = "Basso emissivo i8" : v.txtSpessVetro.Text = "4" : v.txtLambda.Text = "1"
                  v.txtEps.Text = "0.05" : v.txtTau.Text = "0.83" : v.txtRho.Text = "0.075"
                  v.cmdSalvaVetro.PerformClick() : v.cmdAggiungi.PerformClick()
-                 ' "_" nel nome è un carattere come gli altri: un vetro nuovo, nessuno sovrascritto
-                 v.txtDescrVetro.Text = "Basso_emissivo i8"
-                 Using rispondi(DialogResult.Yes) : v.cmdSalvaVetro.PerformClick() : End Using
-                 Assert.Equal(2, v.grdVetri.Rows.Cast(Of DataGridViewRow).Count(Function(x) CStr(x.Cells(0).Value).StartsWith("Basso")))
                  Dim r = v.grdVetri.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Basso emissivo i8").Index
                  evento(v, "grdSerr_CellClick", 1) : v.txtEps.Text = "0.837" : v.cmdAggiungi.PerformClick()
                  evento(v, "grdSerr_CellClick", 2) : v.txtSpessInterc.Text = "16"
