@@ -203,7 +203,6 @@ Public Class frmTempest
         g.Flush()
         g.Dispose()
         hpen.Dispose()
-        fnt.Dispose()
         hPenRed.Dispose() : hPenGreen.Dispose() : bfill.Dispose()
 
     End Sub

@@ -47,20 +47,16 @@ Module modIO
         End Try
         ' A material read without ur/sd pairs (ur left Nothing) has none to insert.
         If mat.ur Is Nothing Then Exit Sub
-        Try
-            ' mat.sd must have at least as many entries as mat.ur. An insert failure ends the loop
-            ' and goes to the caller; rows already inserted stay.
-            For i As Integer = 0 To mat.ur.Length - 1
-                cmd.CommandText = "INSERT INTO sdvar (IDmat,ur,sd) VALUES (?,?,?)"
-                cmd.Parameters.Clear()
-                cmd.Parameters.AddWithValue("@IDmat", ID)
-                cmd.Parameters.AddWithValue("@ur", mat.ur(i))
-                cmd.Parameters.AddWithValue("@sd", mat.sd(i))
-                cmd.ExecuteNonQuery()
-            Next
-        Catch ex As Exception
-            Throw
-        End Try
+        ' mat.sd must have at least as many entries as mat.ur. An insert failure ends the loop
+        ' and goes to the caller; rows already inserted stay.
+        For i As Integer = 0 To mat.ur.Length - 1
+            cmd.CommandText = "INSERT INTO sdvar (IDmat,ur,sd) VALUES (?,?,?)"
+            cmd.Parameters.Clear()
+            cmd.Parameters.AddWithValue("@IDmat", ID)
+            cmd.Parameters.AddWithValue("@ur", mat.ur(i))
+            cmd.Parameters.AddWithValue("@sd", mat.sd(i))
+            cmd.ExecuteNonQuery()
+        Next
     End Sub
 
     Public Sub creaTabSdVar(ByRef cnn As OleDbConnection)
