@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Verifiche termoigrometriche (issue 6). Una sola classe: clsGlaser.Rmax è condiviso.
+' Verifiche termoigrometriche. Una sola classe: clsGlaser.Rmax è condiviso.
 Public Class CondensationTests
 
     ' Clima tipo Milano (UNI 10349): Te [°C] da gennaio, Pe all'80 % di umidità; riscaldamento ottobre-aprile.

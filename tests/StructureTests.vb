@@ -34,7 +34,7 @@ Public Class StructureTests
     End Function
 
     <Fact>
-    Public Sub Lavoro1_ComponiParete()
+    Public Sub ComponiParete()
         Dim p = componi()
         Assert.Equal({"MUR", "INA", "MUR"}, parete.materiali.Select(Function(m) m.cat))
         Assert.Equal({"0.250", "260.06", "260.06", "0.77", "1.294"}, p.grdRis.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value))
@@ -51,7 +51,7 @@ Public Class StructureTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro2_SalvaRiapriElimina_ElementoInterno()
+    Public Sub SalvaRiapriElimina_ElementoInterno()
         Dim p = componi()
         p.chkInt.Checked = True
         Dim U = parete.U
@@ -82,7 +82,7 @@ Public Class StructureTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro2_ModificaDopoSalva_NuovoChiedeDiSalvare()
+    Public Sub ModificaDopoSalva_NuovoChiedeDiSalvare()
         Dim p = componi()
         alProssimo("frmSalva", Sub(s)
                                    DirectCast(s, frmSalva).txtDescr.Text = "Parete i13"
@@ -103,7 +103,7 @@ Public Class StructureTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro3_SimulazioneGiornalieraEsporta()
+    Public Sub SimulazioneGiornalieraEsporta()
         componi()
         Dim d = F.frmDina
         d.Show()

@@ -142,7 +142,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro1_NuovaFinestra()
+    Public Sub NuovaFinestra()
         suUI(Sub()
                  modFin.finestra = New clsFinestra(clima)
                  Dim t As New frmTipoSerr
@@ -167,7 +167,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro2_Telaio()
+    Public Sub Telaio()
         suUI(Sub()
                  Dim fin = mista()
                  With F.frmTelai
@@ -194,7 +194,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro3_SuperficieVetrata()
+    Public Sub SuperficieVetrata()
         suUI(Sub()
                  finestra(2, 0, 1.2, 1.4, 0.45, 1.15)
                  Dim v = F.frmVetri
@@ -219,7 +219,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro4_Giunzioni()
+    Public Sub Giunzioni()
         suUI(Sub()
                  Dim fin = mista()
                  fin.telaio.indMat = 7 : fin.giuntoTrasp.psi = 0
@@ -233,7 +233,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro5_PannelloOpaco()
+    Public Sub PannelloOpaco()
         suUI(Sub()
                  Dim p = F.frmPannello, fin = finestra(2, 2, 1.2, 2.2, 0.45, 1.9)
                  p.Show() : evento(p, "frmParete_Activated")
@@ -257,7 +257,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro6_RisultatiEVerifiche()
+    Public Sub RisultatiEVerifiche()
         suUI(Sub()
                  Dim fin = mista(), r = F.frmRisFin
                  clima.sigla = ""
@@ -279,7 +279,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro7_SalvaRiapriElimina()
+    Public Sub SalvaRiapriElimina()
         suUI(Sub()
                  Dim fin = mista()
                  fin.calcU()
@@ -305,7 +305,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub Lavoro8_RiapertoMetalloTieneIlTelaio()
+    Public Sub RiapertoMetalloTieneIlTelaio()
         suUI(Sub()
                  ' metallo con taglio termico, mostrato nel Telaio e salvato; poi un telaio in PVC
                  Dim fin = mista()
