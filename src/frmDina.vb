@@ -28,20 +28,20 @@ Public Class frmDina
         lblYieA.Text = Format(EF.Yie, "0.0000")
         lblFaA.Text = Format(EF.fa, "0.0000")
 
-        Dim sec As Integer
+        Dim minuti As Integer
 
-        ' sec holds minutes here: phi = 9.5 gives 570, shown as "9h 30'".
-        sec = EF.phi * 60
+        ' phi = 9.5 h gives 570 minutes, shown as "9h 30'".
+        minuti = EF.phi * 60
 
-        lblPhiA.Text = ((sec \ 60).ToString & "h " & (sec - 60 * (sec \ 60)).ToString & "'")
+        lblPhiA.Text = ((minuti \ 60).ToString & "h " & (minuti - 60 * (minuti \ 60)).ToString & "'")
 
-        sec = EF.phiT * 60
+        minuti = EF.phiT * 60
 
-        lblPhiT.Text = ((sec \ 60).ToString & "h " & (sec - 60 * (sec \ 60)).ToString & "'")
+        lblPhiT.Text = ((minuti \ 60).ToString & "h " & (minuti - 60 * (minuti \ 60)).ToString & "'")
 
-        sec = EF.phiPhi * 60
+        minuti = EF.phiPhi * 60
 
-        lblPhiPhi.Text = ((sec \ 60).ToString & "h " & (sec - 60 * (sec \ 60)).ToString & "'")
+        lblPhiPhi.Text = ((minuti \ 60).ToString & "h " & (minuti - 60 * (minuti \ 60)).ToString & "'")
 
         ' A zero admittance is shown as n.d., and the matching capacity below is hidden under the
         ' same zero test.
@@ -161,7 +161,7 @@ Public Class frmDina
 
         For i = 1 To 5
             g.DrawLine(Pens.Blue, v + i * dx, v, v + i * dx, picTemp.ClientSize.Height - v)
-            g.DrawString(CStr(i * 4) & "h", FontStampa, Brushes.Black, v + i * dx - 10, CInt(picTemp.ClientSize.Height - 25))
+            g.DrawString(CStr(i * 4) & "h", FontStampa, Brushes.Black, v + i * dx - 10, picTemp.ClientSize.Height - 25)
         Next
         'contorno
         g.DrawRectangle(Pens.Black, v, v, picTemp.ClientSize.Width - 2 * v, picTemp.ClientSize.Height - 2 * v)
@@ -260,7 +260,7 @@ Public Class frmDina
 
         For i = 1 To 5
             g.DrawLine(Pens.Blue, v + i * dx, v, v + i * dx, picTemp.ClientSize.Height - v)
-            g.DrawString(CStr(i * 4) & "h", FontStampa, Brushes.Black, v + i * dx - 10, CInt(picTemp.ClientSize.Height - 25))
+            g.DrawString(CStr(i * 4) & "h", FontStampa, Brushes.Black, v + i * dx - 10, picTemp.ClientSize.Height - 25)
         Next
         'contorno
         g.DrawRectangle(Pens.Black, v, v, picTemp.ClientSize.Width - 2 * v, picTemp.ClientSize.Height - 2 * v)
@@ -384,11 +384,11 @@ Public Class frmDina
         lblYie.Text = Format(parete.Yie, "0.0000")
         lblFa.Text = Format(parete.f, "0.0000")
 
-        Dim sec As Integer
+        Dim minuti As Integer
 
-        sec = parete.phi * 60
+        minuti = parete.phi * 60
 
-        lblPhi.Text = ((sec \ 60).ToString & "h " & (sec - 60 * (sec \ 60)).ToString & "'")
+        lblPhi.Text = ((minuti \ 60).ToString & "h " & (minuti - 60 * (minuti \ 60)).ToString & "'")
         lblYee.Text = Format(parete.Yee, "0.0000")
         lblYii.Text = Format(parete.Yii, "0.0000")
         lblCe.Text = Format(parete.chiEst, "0.0000")
@@ -430,8 +430,8 @@ Public Class frmDina
         If Tmax - Tmin = 0 Then Exit Sub
         ' scalaX, scalaT and Tmin are kept in fields because grafTemp reuses them, so a scale
         ' routine must have run before any hour is plotted.
-        scalaX = CSng(picGraf.Width - 2 * y) / parete.spess
-        scalaT = CSng(picGraf.Height - 2 * y) / (Tmax - Tmin)
+        scalaX = (picGraf.Width - 2 * y) / parete.spess
+        scalaT = (picGraf.Height - 2 * y) / (Tmax - Tmin)
         Dim altG As Integer
         altG = (picGraf.Height - 2 * y) / 5
         For i = 1 To 4
@@ -527,8 +527,8 @@ Public Class frmDina
         Next
 
         If PhiMax - PhiMin = 0 Then Exit Sub
-        scalaX = CSng(picGraf.Width - 2 * y) / parete.spess
-        scalaF = CSng(picGraf.Height - 2 * y) / (PhiMax - PhiMin)
+        scalaX = (picGraf.Width - 2 * y) / parete.spess
+        scalaF = (picGraf.Height - 2 * y) / (PhiMax - PhiMin)
         Dim altG As Integer
         altG = (picGraf.Height - 2 * y) / 5
         For i = 1 To 4

@@ -44,45 +44,45 @@ Public Class frmParete
             End If
         End With
         Dim strSql As String = "SELECT * FROM materiali WHERE cat = ? ORDER BY ind"
-        Dim cmdColla As New OleDbCommand()
-        cmdColla.CommandText = strSql
-        cmdColla.Parameters.AddWithValue("@cat", cat)
+        Dim cmdMat As New OleDbCommand()
+        cmdMat.CommandText = strSql
+        cmdMat.Parameters.AddWithValue("@cat", cat)
         Dim u As Integer
         If chkUte.Checked Then
-            cmdColla.Connection = connUte
+            cmdMat.Connection = connUte
         Else
-            cmdColla.Connection = connDalvovex
+            cmdMat.Connection = connDalvovex
         End If
-        Dim rstColla As OleDbDataReader
-        rstColla = cmdColla.ExecuteReader
-        If rstColla.IsClosed Then Exit Sub
+        Dim rstMat As OleDbDataReader
+        rstMat = cmdMat.ExecuteReader
+        If rstMat.IsClosed Then Exit Sub
         With grdMat
             .Rows.Clear()
             u = 0
-            While rstColla.Read
+            While rstMat.Read
                 .Rows.Add()
                 ' The archive index is kept in the row header, and grdMat_CellClick reads it back
                 ' as IDmat.
-                .Rows(u).HeaderCell.Value = rstColla("Ind").ToString
-                .Rows(u).Cells(0).Value = rstColla("nome")
+                .Rows(u).HeaderCell.Value = rstMat("Ind").ToString
+                .Rows(u).Cells(0).Value = rstMat("nome")
                 If chkUte.Checked Then
-                    .Rows(u).Cells(1).Value = Format(rstColla("rho"), "0.00")
-                    .Rows(u).Cells(2).Value = Format(rstColla("lambda"), "0.000")
+                    .Rows(u).Cells(1).Value = Format(rstMat("rho"), "0.00")
+                    .Rows(u).Cells(2).Value = Format(rstMat("lambda"), "0.000")
                 Else
-                    .Rows(u).Cells(1).Value = rstColla("rho")
-                    .Rows(u).Cells(2).Value = rstColla("lambda")
+                    .Rows(u).Cells(1).Value = rstMat("rho")
+                    .Rows(u).Cells(2).Value = rstMat("lambda")
                 End If
-                .Rows(u).Cells(3).Value = rstColla("massaSup")
-                .Rows(u).Cells(4).Value = rstColla("R")
-                .Rows(u).Cells(5).Value = Format(rstColla("C"), "0.00")
-                If CDbl(rstColla("mu")) < 0 Then
+                .Rows(u).Cells(3).Value = rstMat("massaSup")
+                .Rows(u).Cells(4).Value = rstMat("R")
+                .Rows(u).Cells(5).Value = Format(rstMat("C"), "0.00")
+                If CDbl(rstMat("mu")) < 0 Then
                     .Rows(u).Cells(6).Value = "var"
                 Else
-                    .Rows(u).Cells(6).Value = rstColla("mU")
+                    .Rows(u).Cells(6).Value = rstMat("mU")
                 End If
                 u += 1
             End While
-            rstColla.Close()
+            rstMat.Close()
         End With
     End Sub
 
