@@ -112,7 +112,7 @@ Public Class CondensationTests
         Assert.Equal(0.01, g.interfacce(2).spess, 9)
     End Sub
 
-    ' I tre lavori nei loro form, con la località Milano di anit.db e una parete con membrana bituminosa
+    ' Le tre verifiche nei loro form, con la località Milano di anit.db e una parete con membrana bituminosa
     ' esterna (sd 200 m), lana minerale e cartongesso: condensa d'inverno, asciuga ad agosto.
     Private Shared Function Prepara() As EvsaLin.My.MyProject.MyForms
         Dim f = EvsaLin.My.MyProject.Forms

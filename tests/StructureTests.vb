@@ -56,7 +56,7 @@ Public Class StructureTests
         p.chkInt.Checked = True
         Dim U = parete.U
         alProssimo("frmSalva", Sub(s)
-                                   DirectCast(s, frmSalva).txtDescr.Text = "Interna i4"
+                                   DirectCast(s, frmSalva).txtDescr.Text = "Interna"
                                    DirectCast(s, frmSalva).btnOK.PerformClick()
                                End Sub)
         F.frmMainDalvovex.GetType.GetMethod("mnuItemSalvaOpa_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.frmMainDalvovex, {Nothing, EventArgs.Empty})
@@ -65,7 +65,7 @@ Public Class StructureTests
         a.GetType.GetMethod("aggiornaPar", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(a, Nothing)
         evento(a, "grdPar_CellClick", 0)
         evento(a, "btnApri_Click")
-        Assert.Equal({"Interna i4", "1"}, {parete.descr, parete.bSupE.ToString})
+        Assert.Equal({"Interna", "1"}, {parete.descr, parete.bSupE.ToString})
         Assert.Equal(U, parete.U, 9)
         Assert.Equal(3, parete.materiali.Count)
         ' a stored layer that cannot be read: the element open stays
@@ -85,7 +85,7 @@ Public Class StructureTests
     Public Sub ModificaDopoSalva_NuovoChiedeDiSalvare()
         Dim p = componi()
         alProssimo("frmSalva", Sub(s)
-                                   DirectCast(s, frmSalva).txtDescr.Text = "Parete i13"
+                                   DirectCast(s, frmSalva).txtDescr.Text = "Parete"
                                    DirectCast(s, frmSalva).btnOK.PerformClick()
                                End Sub)
         evento(F.frmMainDalvovex, "mnuItemSalvaOpa_Click")

@@ -90,7 +90,7 @@ Public Class WindowTests
         f.telaio.indMat = 3
         f.calcPsi(0) : f.giuntoPann.psi = 0.1
         f.pann.materiali.Add(New clsMateriale With {.cat = "ISO", .descr = "Isolante", .spess = 0.03, .lambda = 0.035, .rho = 30})
-        f.pann.U = 0.9 : f.descr = "Prova i8"
+        f.pann.U = 0.9 : f.descr = "Prova"
         Return f
     End Function
 
@@ -200,10 +200,10 @@ Public Class WindowTests
                  Dim v = F.frmVetri
                  v.Show() : evento(v, "frmVetri_Activated")
                  evento(v, "grdSerr_CellClick", 3)
-                 v.txtDescrVetro.Text = "Basso emissivo i8" : v.txtSpessVetro.Text = "4" : v.txtLambda.Text = "1"
+                 v.txtDescrVetro.Text = "Basso emissivo" : v.txtSpessVetro.Text = "4" : v.txtLambda.Text = "1"
                  v.txtEps.Text = "0.05" : v.txtTau.Text = "0.83" : v.txtRho.Text = "0.075"
                  v.cmdSalvaVetro.PerformClick() : v.cmdAggiungi.PerformClick()
-                 Dim r = v.grdVetri.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Basso emissivo i8").Index
+                 Dim r = v.grdVetri.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Basso emissivo").Index
                  evento(v, "grdSerr_CellClick", 1) : v.txtEps.Text = "0.837" : v.cmdAggiungi.PerformClick()
                  evento(v, "grdSerr_CellClick", 2) : v.txtSpessInterc.Text = "16"
                  v.rbtInsRes.Checked = True : scrivi(v.txtResInterc, "0.2") : Assert.True(v.btnAggInterc.Enabled)
@@ -214,7 +214,7 @@ Public Class WindowTests
                  v.txtIncl.Text = "90"
                  evento(v, "grdSerr_CellClick", 1) : evento(v, "grdVetri_CellClick", r)
                  Using rispondi(DialogResult.Yes) : v.btnElimVetro.PerformClick() : End Using
-                 Assert.DoesNotContain(v.grdVetri.Rows.Cast(Of DataGridViewRow), Function(x) CStr(x.Cells(0).Value) = "Basso emissivo i8")
+                 Assert.DoesNotContain(v.grdVetri.Rows.Cast(Of DataGridViewRow), Function(x) CStr(x.Cells(0).Value) = "Basso emissivo")
              End Sub)
     End Sub
 
@@ -287,7 +287,7 @@ Public Class WindowTests
                  Using rispondi(DialogResult.Yes) : evento(F.frmMainDalvovex, "salvaFin") : End Using
                  Dim a = F.frmApriFin
                  a.Show() : evento(a, "frmApriFin_Activated")
-                 Dim r = a.grdFin.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Prova i8").Index
+                 Dim r = a.grdFin.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Prova").Index
                  evento(a, "grdPar_CellClick", r) : a.btnApri.PerformClick()
                  Dim g = modFin.finestra
                  Assert.NotSame(fin, g)
@@ -300,7 +300,7 @@ Public Class WindowTests
                  a = F.frmApriFin : a.Show() : evento(a, "frmApriFin_Activated")
                  evento(a, "grdPar_CellClick", r)
                  Using rispondi(DialogResult.Yes) : a.btnElim.PerformClick() : End Using
-                 Assert.Equal(0, a.grdFin.Rows.Cast(Of DataGridViewRow).Count(Function(x) CStr(x.Cells(0).Value) = "Prova i8"))
+                 Assert.Equal(0, a.grdFin.Rows.Cast(Of DataGridViewRow).Count(Function(x) CStr(x.Cells(0).Value) = "Prova"))
              End Sub)
     End Sub
 
@@ -309,14 +309,14 @@ Public Class WindowTests
         suUI(Sub()
                  ' metallo con taglio termico, mostrato nel Telaio e salvato; poi un telaio in PVC
                  Dim fin = mista()
-                 fin.descr = "Metallo i13" : fin.telaio.indMat = 7 : fin.telaio.spess = 0.012 : fin.calcPsi(0)
+                 fin.descr = "Metallo" : fin.telaio.indMat = 7 : fin.telaio.spess = 0.012 : fin.calcPsi(0)
                  Dim t = F.frmTelai
                  t.Show() : evento(t, "frmTelai_Activated")
                  Using rispondi(DialogResult.OK) : evento(F.frmMainDalvovex, "salvaFin") : End Using
                  mista() : evento(t, "frmTelai_Activated")
                  Dim a = F.frmApriFin
                  a.Show() : evento(a, "frmApriFin_Activated")
-                 evento(a, "grdPar_CellClick", a.grdFin.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Metallo i13").Index)
+                 evento(a, "grdPar_CellClick", a.grdFin.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells(0).Value) = "Metallo").Index)
                  a.btnApri.PerformClick()
                  Dim g = modFin.finestra
                  evento(t, "frmTelai_Activated")
