@@ -147,7 +147,7 @@ Public Class frmApriFin
         While pagineMat.Read()
             ' Panes and gas gaps are addressed by their nr, so rows land in their own slot
             ' whatever their order.
-            With finestra.trasp.get_vetro(pagineMat("nr"))
+            With finestra.trasp.vetro(pagineMat("nr"))
                 .descr = pagineMat("descr").ToString
                 .spess = Val(VirgPunto(pagineMat("spess").ToString))
                 .lambda = Val(VirgPunto(pagineMat("lambda").ToString))
@@ -161,7 +161,7 @@ Public Class frmApriFin
         comm.CommandText = "SELECT * FROM finInterc WHERE ID = " & IDfin & " ORDER BY nr"
         pagineMat = comm.ExecuteReader()
         While pagineMat.Read()
-            With finestra.trasp.get_intGas(pagineMat("nr"))
+            With finestra.trasp.intGas(pagineMat("nr"))
                 .IDgas = pagineMat("gas")
                 .spess = Val(VirgPunto(pagineMat("spess").ToString))
                 .R = Val(VirgPunto(pagineMat("R").ToString))

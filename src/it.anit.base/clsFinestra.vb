@@ -269,14 +269,6 @@ Namespace Global.it.anit.base
             End Set
         End Property
 
-        Public Function get_vetro(ByVal n As Integer) As clsVetro
-            Return vetro(n)
-        End Function
-
-        Public Function get_intGas(ByVal n As Integer) As clsIntGas
-            Return intGas(n)
-        End Function
-
         ''' <summary>Resistenza dell'intercapedine k (UNI EN 673): 1/(hr + hg); i salti di temperatura
         ''' delle intercapedini, 15 K in tutto, si ripartiscono secondo le resistenze.</summary>
         Friend Function Rgas(ByVal k As Integer) As Double
