@@ -298,7 +298,7 @@ Public Class frmPannello
                 col = colore(mat.cat)
                 br1 = New SolidBrush(col)
                 br2 = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.BackwardDiagonal, Color.Black, col)
-                ' Each layer's share of the 170-pixel drawing side, truncated to an Integer; for
+                ' Each layer's share of the 170-pixel drawing side, rounded to an Integer; for
                 ' example 0.1 m in a 0.4 m panel gives 42.5, stored as 42. pann.spess comes from
                 ' calcTot, so aggiornaDati must run calcTot before grafico.
                 spess = mat.spess * 170 / pann.spess

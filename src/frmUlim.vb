@@ -25,8 +25,7 @@ Public Class frmUlim
 
         ' With bSupE 2 or 3 the ground-contact U for the orientation is shown instead of parete.U.
         If parete.bSupE = 2 Or parete.bSupE = 3 Then
-            Dim U As Double = parete.condSup.controTerra.U(parete.orient)
-            Me.lblU.Text = U.ToString("0.000")
+            Me.lblU.Text = parete.condSup.controTerra.U(parete.orient).ToString("0.000")
         Else
             Me.lblU.Text = parete.U.ToString("0.000")
         End If
