@@ -12,7 +12,7 @@ Module modGraf
     ''' </summary>
     Public Sub grafGlaser(ByRef Index As Integer, ByRef pic As PictureBox, ByRef vap As clsGlaser, Optional ByVal sFile As String = "", Optional ByVal largh As Integer = 0, Optional ByVal alt As Integer = 0)
         Dim i, lx, ly, largh_tot, altezza_tot As Integer
-        Dim scalSp, scalP, posY, StY, lySopra, x As Single
+        Dim scalSp, scalP, posY, StY, PSopra, x As Single
         Dim bmStil As Brush
         Dim bmFin As Bitmap
         Dim grafFin As Graphics
@@ -21,9 +21,9 @@ Module modGraf
         Dim stringFormatTesto As StringFormat
         Dim punto As clsInterfaccia
         Dim materiale As clsMateriale
-        Dim Umax, MaMax As Double
-        Dim Xasse, Yasse, PsSopra, PsAsse As Single
-        Dim StepY, StepP As Single
+        Dim Tmax, Pmax As Double
+        Dim TAsse, PAsse, PsSopra, PsAsse As Single
+        Dim URSopra, URAsse As Single
 
         ' Without a picture box, largh and alt set the bitmap size; both must be positive or New
         ' Bitmap throws.
@@ -53,9 +53,9 @@ Module modGraf
         ' Each panel is 200×165 px. The right panel starts at xpress = 30+15+200 = 245 and ends at
         ' 445.
         ly = 165
-        Dim yg As Integer = 15
-        Dim xpress As Integer = 30 + yg + lx
-        Dim xHR As Integer = 60 + yg + xHR + 2 * lx
+        Dim xTemp As Integer = 15
+        Dim xpress As Integer = 30 + xTemp + lx
+        Dim xHR As Integer = 60 + xTemp + 2 * lx
         Dim yLeg As Integer = 40
         ' One text line plus 2 px below the panel bottom, under the thickness figures drawn at
         ' yLeg+ly.
@@ -63,14 +63,14 @@ Module modGraf
 
         stringFormatTesto.Alignment = StringAlignment.Center
         grafFin.FillRectangle(bmStil, 0, 0, largh_tot, altezza_tot)
-        grafFin.FillRectangle(Brushes.White, yg, yLeg, lx, ly)
+        grafFin.FillRectangle(Brushes.White, xTemp, yLeg, lx, ly)
         grafFin.FillRectangle(Brushes.White, xpress, yLeg, lx, ly)
         penStil.Color = Color.Blue
 
         'disegna linee cm x spessori
         posY = ly / 5
         For i = 1 To 4
-            grafFin.DrawLine(penStil, yg, yLeg + posY * i, yg + lx, yLeg + posY * i)
+            grafFin.DrawLine(penStil, xTemp, yLeg + posY * i, xTemp + lx, yLeg + posY * i)
             grafFin.DrawLine(penStil, xpress, yLeg + posY * i, xpress + lx, yLeg + posY * i)
         Next
         ' Pixels per unit of wall thickness. The labels multiply thickness by 100 for the cm axis,
@@ -84,11 +84,11 @@ Module modGraf
             ' The last boundary coincides with the panel's right edge, which the frame draws
             ' later.
             If i < vap.parete.materiali.Count Then
-                grafFin.DrawLine(penStil, yg + x, yLeg, yg + x, yLeg + ly)
+                grafFin.DrawLine(penStil, xTemp + x, yLeg, xTemp + x, yLeg + ly)
                 grafFin.DrawLine(penStil, xpress + x, yLeg, xpress + x, yLeg + ly)
             End If
             'scrive percentuali di spessore
-            grafFin.DrawString((posY * 100).ToString("0"), font_testo, Brushes.Black, yg + x, yLeg + ly, stringFormatTesto)
+            grafFin.DrawString((posY * 100).ToString("0"), font_testo, Brushes.Black, xTemp + x, yLeg + ly, stringFormatTesto)
             grafFin.DrawString((posY * 100).ToString("0"), font_testo, Brushes.Black, xpress + x, yLeg + ly, stringFormatTesto)
         Next i
         'disegna livello minimo di umidità
@@ -96,9 +96,9 @@ Module modGraf
         penStil.Color = Color.Red
         grafFin.DrawLine(penStil, xpress, yLeg + posY, xpress + lx, yLeg + posY)
 
-        grafFin.DrawString("0", font_testo, Brushes.Black, yg, yLeg + ly, stringFormatTesto)
+        grafFin.DrawString("0", font_testo, Brushes.Black, xTemp, yLeg + ly, stringFormatTesto)
         grafFin.DrawString("0", font_testo, Brushes.Black, xpress, yLeg + ly, stringFormatTesto)
-        grafFin.DrawString("Spessore [cm]", font_testo, Brushes.Black, yg, y1, StringFormat.GenericDefault)
+        grafFin.DrawString("Spessore [cm]", font_testo, Brushes.Black, xTemp, y1, StringFormat.GenericDefault)
         grafFin.DrawString("Spessore [cm]", font_testo, Brushes.Black, xpress, y1, StringFormat.GenericDefault)
         'titoli cartelle
         font_testo.Dispose()
@@ -106,23 +106,23 @@ Module modGraf
         grafFin.DrawString("Pressione di saturazione [Pa]", font_testo, Brushes.Green, xpress, 0, StringFormat.GenericDefault)
 
         penStil.Color = Color.Black
-        grafFin.DrawString("Temperatura [°C]", font_testo, Brushes.Black, yg, yLeg - font_testo.Height - 5, StringFormat.GenericDefault)
+        grafFin.DrawString("Temperatura [°C]", font_testo, Brushes.Black, xTemp, yLeg - font_testo.Height - 5, StringFormat.GenericDefault)
         grafFin.DrawString("Pressione nell'interfaccia [Pa]", font_testo, Brushes.Black, xpress, font_testo.Height, StringFormat.GenericDefault)
         grafFin.DrawString("Umidità relativa [%]", font_testo, Brushes.Red, xpress, 2 * font_testo.Height, StringFormat.GenericDefault)
         font_testo.Dispose()
         font_testo = New Font("MS Sans Serif", lp, FontStyle.Regular)
         If Index > 0 Then
-            'calcola valori Tmax e Umax
-            Umax = 0 : MaMax = 0
+            'calcola valori Tmax e Pmax
+            Tmax = 0 : Pmax = 0
             For Each punto In vap.interfacce
-                ' Umax rises in 5 °C steps until it is more than 1 above every interface
-                ' temperature; a maximum of 19.5 gives 25. MaMax does the same in 500 Pa steps,
+                ' Tmax rises in 5 °C steps until it is more than 1 above every interface
+                ' temperature; a maximum of 19.5 gives 25. Pmax does the same in 500 Pa steps,
                 ' keeping a 100 Pa margin over saturation pressure.
-                Do While Umax <= punto.Temp(Index) + 1
-                    Umax += 5
+                Do While Tmax <= punto.Temp(Index) + 1
+                    Tmax += 5
                 Loop
-                Do While MaMax <= punto.PressS(Index) + 100
-                    MaMax += 500
+                Do While Pmax <= punto.PressS(Index) + 100
+                    Pmax += 500
                 Loop
             Next
 
@@ -131,8 +131,8 @@ Module modGraf
             posY = ly / 5
             For i = 1 To 5
                 StY = yLeg + ly - i * posY
-                grafFin.DrawString((i * Umax / 5).ToString, font_testo, Brushes.Black, yg, StY, stringFormatTesto)
-                grafFin.DrawString((i * MaMax / 5).ToString, font_testo, Brushes.Black, xpress, StY, stringFormatTesto)
+                grafFin.DrawString((i * Tmax / 5).ToString, font_testo, Brushes.Black, xTemp, StY, stringFormatTesto)
+                grafFin.DrawString((i * Pmax / 5).ToString, font_testo, Brushes.Black, xpress, StY, stringFormatTesto)
                 grafFin.DrawString((i * 100 / 5).ToString & "%", font_testo, Brushes.Red, xHR, StY, stringFormatTesto)
             Next
 
@@ -141,60 +141,60 @@ Module modGraf
             penStil = New Pen(Color.Black, 3)
             punto = vap.interfacce(0)
             'calcola coord spessore di partenza
-            posY = yg
+            posY = xTemp
             i = 1
             ' Plotting starts after the first bVent layers; with bVent 0 it starts at the left
-            ' edge yg.
+            ' edge xTemp.
             Do While i <= vap.parete.bVent
                 materiale = vap.parete.materiali(i - 1)
                 posY += CSng(materiale.spess * scalSp)
                 i += 1
             Loop 'lo spess parte dalla faccia esterna materiale fino alla bocca d'aria
-            StY = yLeg + ly - punto.Temp(Index) * ly / Umax 'scalY Temp
-            lySopra = yLeg + ly - punto.Press(Index) * ly / MaMax
-            PsSopra = yLeg + ly - punto.PressS(Index) * ly / MaMax
+            StY = yLeg + ly - punto.Temp(Index) * ly / Tmax 'scalY Temp
+            PSopra = yLeg + ly - punto.Press(Index) * ly / Pmax
+            PsSopra = yLeg + ly - punto.PressS(Index) * ly / Pmax
             ' Relative humidity is Press/PressS mapped to the full panel height, so a ratio of 1
             ' reaches the top.
-            StepY = yLeg + ly - punto.Press(Index) / punto.PressS(Index) * ly 'scalY Umidità
+            URSopra = yLeg + ly - punto.Press(Index) / punto.PressS(Index) * ly 'scalY Umidità
 
             For i = 2 To vap.interfacce.Count
                 punto = vap.interfacce(i - 1)
                 ' Each interface's spess is its distance from the previous interface, added to the
                 ' running x.
                 scalP = posY + punto.spess * scalSp
-                Xasse = yLeg + ly - punto.Temp(Index) * ly / Umax
-                Yasse = yLeg + ly - punto.Press(Index) * ly / MaMax
-                PsAsse = yLeg + ly - punto.PressS(Index) * ly / MaMax
+                TAsse = yLeg + ly - punto.Temp(Index) * ly / Tmax
+                PAsse = yLeg + ly - punto.Press(Index) * ly / Pmax
+                PsAsse = yLeg + ly - punto.PressS(Index) * ly / Pmax
                 ' A zero saturation pressure would divide by zero, so the point is placed at y 0
                 ' instead.
                 If punto.PressS(Index) = 0 Then
-                    StepP = 0
+                    URAsse = 0
                 Else
-                    StepP = yLeg + ly - punto.Press(Index) / punto.PressS(Index) * ly 'scalY Umidità
+                    URAsse = yLeg + ly - punto.Press(Index) / punto.PressS(Index) * ly 'scalY Umidità
                 End If
                 '
                 penStil.Color = Color.Black
-                grafFin.DrawLine(penStil, posY, StY, scalP, Xasse)
-                ' posY already includes the left margin yg, so the right panel subtracts it before
+                grafFin.DrawLine(penStil, posY, StY, scalP, TAsse)
+                ' posY already includes the left margin xTemp, so the right panel subtracts it before
                 ' adding xpress.
-                grafFin.DrawLine(penStil, xpress - yg + posY, lySopra, xpress - yg + scalP, Yasse)
+                grafFin.DrawLine(penStil, xpress - xTemp + posY, PSopra, xpress - xTemp + scalP, PAsse)
                 penStil.Color = Color.Green
-                grafFin.DrawLine(penStil, xpress - yg + posY, PsSopra, xpress - yg + scalP, PsAsse)
+                grafFin.DrawLine(penStil, xpress - xTemp + posY, PsSopra, xpress - xTemp + scalP, PsAsse)
                 penStil.Color = Color.Red
-                grafFin.DrawLine(penStil, xpress - yg + posY, StepY, xpress - yg + scalP, StepP)
+                grafFin.DrawLine(penStil, xpress - xTemp + posY, URSopra, xpress - xTemp + scalP, URAsse)
                 'aggiorna coordinate
                 posY = scalP
-                StY = Xasse
-                lySopra = Yasse
+                StY = TAsse
+                PSopra = PAsse
                 PsSopra = PsAsse
-                StepY = StepP
+                URSopra = URAsse
             Next
         End If 'se indice della tabella > 0
         '--------------------------------------------------------------------------------------------
         'ridisegna i riquadri grafici e imposta caratteristiche di visualizzazione
         penStil.Width = 1
         penStil.Color = Color.Black
-        grafFin.DrawRectangle(penStil, yg, yLeg, lx, ly)
+        grafFin.DrawRectangle(penStil, xTemp, yLeg, lx, ly)
         grafFin.DrawRectangle(penStil, xpress, yLeg, lx, ly)
 
         grafFin.Flush()
