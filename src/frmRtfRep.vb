@@ -853,9 +853,9 @@ Public Class frmRtfRep
                 tab.AddColumn(Unit.FromCentimeter(2))
             Next
 
-            Dim cella As Column
-            For Each cella In tab.Columns
-                cella.Format.Alignment = ParagraphAlignment.Right
+            Dim colonna As Column
+            For Each colonna In tab.Columns
+                colonna.Format.Alignment = ParagraphAlignment.Right
             Next
 
             tab.Columns(0).Format.Alignment = ParagraphAlignment.Left
@@ -947,7 +947,6 @@ Public Class frmRtfRep
             Next h
 
             Dim m As Integer
-            Dim lastM As Integer
 
             ' With bAsciug = 1, one extra row is added per year from year 2 up to m. m is nrMesi /
             ' 12 truncated, or 10 when nrMesi is 0. Each row reads index im * 12, the last month
@@ -967,14 +966,14 @@ Public Class frmRtfRep
                     Cel.AddParagraph("settembre " & im)
                     col = 0
 
-                    For lastM = iniz To ultInterf
-                        If VAP.interfacce(lastM).bCond Then
+                    For k = iniz To ultInterf
+                        If VAP.interfacce(k).bCond Then
                             col = col + 1
                             Cel = Rig.Cells(2 * col - 1)
                             Cel.Format.Alignment = ParagraphAlignment.Right
-                            If VAP.interfacce(lastM).Gc(im * 12) <> 0 Then
+                            If VAP.interfacce(k).Gc(im * 12) <> 0 Then
 
-                                If VAP.interfacce(lastM).Gc(im * 12) > 0 Then
+                                If VAP.interfacce(k).Gc(im * 12) > 0 Then
                                     Cel.Shading.Color = Colors.LightYellow
                                 Else
                                     Cel.Shading.Color = Colors.LightCyan
@@ -982,18 +981,18 @@ Public Class frmRtfRep
 
                             End If
 
-                            Cel.AddParagraph(VAP.interfacce(lastM).Gc(im * 12).ToString("0.000"))
+                            Cel.AddParagraph(VAP.interfacce(k).Gc(im * 12).ToString("0.000"))
                             Cel = Rig.Cells(2 * col)
 
-                            If VAP.interfacce(lastM).Ma(im * 12) > 0.5 Then
+                            If VAP.interfacce(k).Ma(im * 12) > 0.5 Then
                                 Cel.Shading.Color = Colors.Red
-                            ElseIf VAP.interfacce(lastM).Ma(im * 12) > 0 Then
+                            ElseIf VAP.interfacce(k).Ma(im * 12) > 0 Then
                                 Cel.Shading.Color = Colors.LightYellow
                             End If
 
-                            Cel.AddParagraph(VAP.interfacce(lastM).Ma(im * 12).ToString("0.000"))
+                            Cel.AddParagraph(VAP.interfacce(k).Ma(im * 12).ToString("0.000"))
                         End If
-                    Next lastM
+                    Next k
 
                 Next im
             End If
@@ -1188,7 +1187,7 @@ Public Class frmRtfRep
     ''' </summary>
     Private Sub scriviTrasm(ByRef sezione As Section, ByRef parete As clsParete)
         Dim cella As Cell
-        Dim verifTrasmInt As Integer
+        Dim rigaU As Integer
         Dim verifTrasmEst As Integer
         Dim verifPeriodEst As Integer
         Dim Uref As Double
@@ -1264,29 +1263,29 @@ Public Class frmRtfRep
         ' The region must match one of these upper-case names exactly to select row 1 of Urif and
         ' Ulim. Any other value, including empty, uses row 0.
         If clima.regione = "LOMBARDIA" Or clima.regione = "EMILIA" Then
-            verifTrasmInt = 1
+            rigaU = 1
         Else
-            verifTrasmInt = 0
+            rigaU = 0
         End If
 
         ' orient 0 selects column 0, orient -1 selects column 2, and every other value selects
         ' column 1. The same choice is made for Ulim below.
         If parete.orient = 0 Then
-            Uref = anitRif.Urif(verifTrasmInt, 0)
+            Uref = anitRif.Urif(rigaU, 0)
         ElseIf parete.orient = -1 Then
-            Uref = anitRif.Urif(verifTrasmInt, 2)
+            Uref = anitRif.Urif(rigaU, 2)
         Else
-            Uref = anitRif.Urif(verifTrasmInt, 1)
+            Uref = anitRif.Urif(rigaU, 1)
         End If
 
         Dim Ulim2 As Double
 
         If parete.orient = 0 Then
-            Ulim2 = anitRif.Ulim(verifTrasmInt, 0)
+            Ulim2 = anitRif.Ulim(rigaU, 0)
         ElseIf parete.orient = -1 Then
-            Ulim2 = anitRif.Ulim(verifTrasmInt, 2)
+            Ulim2 = anitRif.Ulim(rigaU, 2)
         Else
-            Ulim2 = anitRif.Ulim(verifTrasmInt, 1)
+            Ulim2 = anitRif.Ulim(rigaU, 1)
         End If
 
         rig = tabTot.AddRow
@@ -1719,10 +1718,10 @@ Public Class frmRtfRep
         col = tab.Columns(0)
         col.Format.Alignment = ParagraphAlignment.Center
 
-        Dim strumenti As Integer
+        Dim k As Integer
         ' Columns 3 to 6 carry the four numeric values and are right-aligned.
-        For strumenti = 3 To 6
-            col = tab.Columns(strumenti)
+        For k = 3 To 6
+            col = tab.Columns(k)
             col.Format.Alignment = ParagraphAlignment.Right
 
         Next
@@ -1918,8 +1917,8 @@ Public Class frmRtfRep
         ' the export here.
         If filename = "" Then Exit Sub
 
-        Dim ddt As RtfDocumentRenderer = New RtfDocumentRenderer
-        ddt.Render(view.Document, filename, "")
+        Dim rtfRenderer As RtfDocumentRenderer = New RtfDocumentRenderer
+        rtfRenderer.Render(view.Document, filename, "")
     End Sub
 
 

@@ -60,16 +60,16 @@ Module modIO
     End Sub
 
     Public Sub creaTabSdVar(ByRef cnn As OleDbConnection)
-        Dim tstSr As OleDbCommand
-        Dim cmd As String
+        Dim comm As OleDbCommand
+        Dim sql As String
 
-        cmd = "CREATE TABLE sdvar ("
-        cmd += "IDmat INTEGER DEFAULT 0,"
-        cmd += "ur DOUBLE DEFAULT 0,"
-        cmd += "sd DOUBLE DEFAULT 0)"
-        tstSr = New OleDbCommand(cmd, cnn)
+        sql = "CREATE TABLE sdvar ("
+        sql += "IDmat INTEGER DEFAULT 0,"
+        sql += "ur DOUBLE DEFAULT 0,"
+        sql += "sd DOUBLE DEFAULT 0)"
+        comm = New OleDbCommand(sql, cnn)
         ' Creation errors, such as the table already existing, are ignored.
-        Try : tstSr.ExecuteNonQuery() : Catch ex As Exception : End Try
+        Try : comm.ExecuteNonQuery() : Catch ex As Exception : End Try
 
     End Sub
 
