@@ -24,15 +24,7 @@ Public Class frmCond
         scriviCond(Me.grdCond, VAP)
         graficoCond(Me.picCond, VAP)
         ' condensa non evaporata entro settembre: verifica non superata, come nella relazione
-        If parete.bCond Then
-            lblVerifica.Text = "Verifica non superata"
-            lblVerifica.BackColor = Color.Red
-            lblVerifica.ForeColor = Color.White
-        Else
-            lblVerifica.Text = "Verifica superata"
-            lblVerifica.BackColor = Color.LightGreen
-            lblVerifica.ForeColor = Color.Black
-        End If
+        esitoVerifica(lblVerifica, Not parete.bCond)
     End Sub
 
 End Class

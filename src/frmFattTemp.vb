@@ -49,15 +49,7 @@ Public Class frmFattTemp
             .Rows(3).Cells(0).Value = (1 / parete.U).ToString("0.00") & " m²K/W"
             .Rows(3).Cells(1).Value = .Rows(3).Cells(0).Value
         End With
-        If cs.ResMin80 > 1 / parete.U Or cs.ResMin80 < 0 Then
-            lblVerifica.Text = "Verifica non superata"
-            lblVerifica.BackColor = Color.Red
-            lblVerifica.ForeColor = Color.White
-        Else
-            lblVerifica.Text = "Verifica superata"
-            lblVerifica.BackColor = Color.LightGreen
-            lblVerifica.ForeColor = Color.Black
-        End If
+        esitoVerifica(lblVerifica, Not (cs.ResMin80 > 1 / parete.U Or cs.ResMin80 < 0))
     End Sub
 
 End Class

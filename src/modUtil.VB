@@ -55,6 +55,19 @@ Module modUtil
         End If
     End Function
 
+    ''' <summary>Esito di una verifica: verde se superata, rosso se no, come nella relazione.</summary>
+    Public Sub esitoVerifica(ByVal lbl As Label, ByVal superata As Boolean)
+        If superata Then
+            lbl.Text = "Verifica superata"
+            lbl.BackColor = Color.LightGreen
+            lbl.ForeColor = Color.Black
+        Else
+            lbl.Text = "Verifica non superata"
+            lbl.BackColor = Color.Red
+            lbl.ForeColor = Color.White
+        End If
+    End Sub
+
     Public Sub colForm(ByRef frm As Form)
 
         frm.BackColor = Color.White
